@@ -98,7 +98,6 @@ Public Class Form_Auswertung
         monatRange(com_monat.Text)
 
 
-        ' Must come after monatRange, because inarbeit(False) enables the print buttons again.
         If prgDemo Then
             cmd_drucken.Enabled = False
             cmd_druckvorschau.Enabled = False
@@ -579,7 +578,7 @@ Public Class Form_Auswertung
 
     ''' <summary>
     ''' Locks the buttons and shows the wait cursor while the list is built. Calling it with False
-    ''' enables all of them, print buttons included.
+    ''' enables all of them, the print buttons only outside demo mode.
     ''' </summary>
     Private Sub inarbeit(wert As Boolean)
 
@@ -587,8 +586,8 @@ Public Class Form_Auswertung
         '  Buttonfreigabe
         ' =====================
         cmd_close.Enabled = Not wert
-        cmd_drucken.Enabled = Not wert
-        cmd_druckvorschau.Enabled = Not wert
+        cmd_drucken.Enabled = Not wert And Not prgDemo
+        cmd_druckvorschau.Enabled = Not wert And Not prgDemo
         cmd_speichern.Enabled = Not wert
         cmd_Pagesetup.Enabled = Not wert
 

@@ -247,7 +247,7 @@ Partial Public Class Form_Hauptmenue
 
         ' The confirmation is asked once per selected row. Tag holds the key given to
         ' Saldo_delete_Tag, and the row is removed only if the deletion succeeds.
-        For Each loesch As ListViewItem In LvSonderfall.Items
+        For Each loesch As ListViewItem In LvSonderfall.Items.Cast(Of ListViewItem).ToList()
             If loesch.Selected = True Then
                 msgfrage = MsgBox("Soll die Buchung endgültig gelöscht werden?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Warnung")
                 If msgfrage = vbYes Then

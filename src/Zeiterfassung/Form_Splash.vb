@@ -17,7 +17,7 @@ Public Class Form_Splash
 
         Copyright.Text = My.Application.Info.Copyright
 
-        AppPath = Environment.GetEnvironmentVariable("appdata") & "\Arbeitszeiterfassung"
+        AppPath = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Arbeitszeiterfassung"
         PrgPath = Application.StartupPath
         If System.IO.Directory.Exists(AppPath) = False Then
             System.IO.Directory.CreateDirectory(AppPath)
@@ -44,7 +44,7 @@ Public Class Form_Splash
 
         Dim verdat As String = AppPath & "\version.ini"
 
-        If My.Computer.FileSystem.FileExists(AppPath & "\nodl") = False Then
+        If My.Computer.FileSystem.FileExists(AppPath & "\nodl") = False Or My.Computer.FileSystem.FileExists(verdat) = False Then
             If My.Computer.FileSystem.FileExists(verdat) = True Then
                 My.Computer.FileSystem.DeleteFile(verdat)             ' alte Versionsdatei löschen, wenn vorhanden
             End If
@@ -102,7 +102,7 @@ Public Class Form_Splash
         ' Versionsdatei für lokale Kontrolle löschen und neu aufbauen für tägliche Prüfung
         '********************************************************************************
 
-        If My.Computer.FileSystem.FileExists(AppPath & "\nodel") = False Then
+        If My.Computer.FileSystem.FileExists(AppPath & "\nodl") = False Then
             If My.Computer.FileSystem.FileExists(verdat) = True Then
                 My.Computer.FileSystem.DeleteFile(verdat)             ' alte Versionsdatei löschen, wenn vorhanden
             End If

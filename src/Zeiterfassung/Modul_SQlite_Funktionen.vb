@@ -326,11 +326,10 @@ Module Modul_SQlite_Funktionen
                 sqlcmd.CommandText += 0 & ","
                 sqlcmd.CommandText += 0 & ","
                 sqlcmd.CommandText += 0 & ","
-                ' The array is indexed by the DayOfWeek value, and Kopf_read_table fills Monday as
-                ' index 1. Example: StundenAmTag(1) = 480 gives tagesSoll 480 and tagesSaldo -480
+                ' The array is indexed Monday = 1 to Sunday = 7, as Kopf_read_table fills it. Example: StundenAmTag(1) = 480 gives tagesSoll 480 and tagesSaldo -480
                 ' for a Monday, until the real times are written.
-                sqlcmd.CommandText += fnKopf.StundenAmTag(UnixToDateTime(newDatum).DayOfWeek) & ","
-                sqlcmd.CommandText += (fnKopf.StundenAmTag(UnixToDateTime(newDatum).DayOfWeek) * -1) & ","
+                sqlcmd.CommandText += fnKopf.StundenAmTag(Weekday(UnixToDateTime(newDatum), FirstDayOfWeek.Monday)) & ","
+                sqlcmd.CommandText += (fnKopf.StundenAmTag(Weekday(UnixToDateTime(newDatum), FirstDayOfWeek.Monday)) * -1) & ","
                 sqlcmd.CommandText += "1)"
                 sqlcmd.ExecuteNonQuery()
             Next
@@ -1010,7 +1009,7 @@ Module Modul_SQlite_Funktionen
 
             End If
 
-            If Kopf_create_table(sqliteUserDatei) Then
+            If Kopf_create_table(fnDatei) Then
 
             End If
 
@@ -1103,7 +1102,7 @@ Module Modul_SQlite_Funktionen
 
             End Try
 
-            If Tag_create_table(sqliteUserDatei) Then
+            If Tag_create_table(fnDatei) Then
 
             End If
 
