@@ -296,7 +296,7 @@ Partial Module Prozeduren
                 End If
         End Select
 
-        With DTag
+        With New DTag
             ' The stored string is the category time followed by the nine rebookings in UKat
             ' order. Anything reading sKatDaten depends on this order.
             .sKatDaten(iEditKatNr) = zFormatedKatUmbuchTotal & StringFormat5(Val(ZeitEditor.editorUKat_0.Text)) & StringFormat5(Val(ZeitEditor.editorUKat_1.Text)) & StringFormat5(Val(ZeitEditor.editorUKat_2.Text)) & StringFormat5(Val(ZeitEditor.editorUKat_3.Text)) & StringFormat5(Val(ZeitEditor.editorUKat_4.Text)) & StringFormat5(Val(ZeitEditor.editorUKat_5.Text)) & StringFormat5(Val(ZeitEditor.editorUKat_6.Text)) & StringFormat5(Val(ZeitEditor.editorUKat_7.Text)) & StringFormat5(Val(ZeitEditor.editorUKat_8.Text))

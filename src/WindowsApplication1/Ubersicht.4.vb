@@ -433,7 +433,7 @@ Partial Public Class Ubersicht
                 nEingabeZeit = AnzeigeVal(ubersichtEingabeZeit.Text)
                 ' The first four characters of the category's day record hold its current time,
                 ' read here as a number.
-                nUKatZeitVorher = Val(Left(DTag.sKatDaten(iKIndex), 4))
+                nUKatZeitVorher = Val(Strings.Left(DTag.sKatDaten(iKIndex), 4))
                 ' Times are in HHMM form, so 2400 is 24:00. A category may never exceed one full
                 ' day.
                 If Summe(nEingabeZeit, nUKatZeitVorher) > 2400 Then
@@ -474,7 +474,7 @@ Partial Public Class Ubersicht
                         nEingabeZeit = Val("-" & Str(AnzeigeVal(ubersichtEingabeStartzeit.Text)))
                         nUKatZeitEingabe = Summe(AnzeigeVal(ubersichtEingabeEndzeit.Text), nEingabeZeit)
                         sZeitEingabeSpeicher = AnzeigeFormat(nUKatZeitEingabe)
-                        nUKatZeitVorher = Val(Left(DTag.sKatDaten(iKIndex), 4))
+                        nUKatZeitVorher = Val(Strings.Left(DTag.sKatDaten(iKIndex), 4))
                         If Summe(nUKatZeitEingabe, nUKatZeitVorher) > 2400 Then
                             MessageBox.Show("Die berechnete Zeit darf nicht grösser als 24:00 sein!", "Fehler")
                         Else
@@ -517,7 +517,7 @@ Partial Public Class Ubersicht
                 ' The duration is negated here, so the same Summe check and update routines
                 ' subtract it from the category.
                 nEingabeZeit = Val("-" & Str(AnzeigeVal(ubersichtEingabeZeit.Text)))
-                nUKatZeitVorher = Val(Left(DTag.sKatDaten(iKIndex), 4))
+                nUKatZeitVorher = Val(Strings.Left(DTag.sKatDaten(iKIndex), 4))
                 ' Subtracting may not take the category below 0:00.
                 If Summe(nEingabeZeit, nUKatZeitVorher) < 0 Then
                     MessageBox.Show("Die berechnete Zeit darf nicht kleiner als 0:00 sein!", "Fehler")
@@ -551,7 +551,7 @@ Partial Public Class Ubersicht
                         ' the amount and not a negative value.
                         sZeitEingabeSpeicher = AnzeigeFormat(nUKatZeitEingabe)
                         nEingabeZeit = Val("-" & Str(nUKatZeitEingabe))
-                        nUKatZeitVorher = Val(Left(DTag.sKatDaten(iKIndex), 4))
+                        nUKatZeitVorher = Val(Strings.Left(DTag.sKatDaten(iKIndex), 4))
                         If Summe(nEingabeZeit, nUKatZeitVorher) < 0 Then
                             MessageBox.Show("Die berechnete Zeit darf nicht kleiner als 0:00 sein!", "Fehler")
                         Else
