@@ -133,7 +133,7 @@ Public Class Form_Neuer_User
             txt_laPause.Text = "9"
             txt_Dauer_kuPause.Text = "30"
             txt_Dauer_laPause.Text = "45"
-            DateTimePicker.Text = Now()
+            DateTimePicker.Value = Now()
             txt_Startsaldo.Text = "00:00"
 
         Else
@@ -176,7 +176,7 @@ Public Class Form_Neuer_User
             txt_laPause.Text = Kopf.ZeitLangePause
             txt_Dauer_kuPause.Text = Kopf.DauerKurzePause
             txt_Dauer_laPause.Text = Kopf.DauerLangePause
-            DateTimePicker.Text = UnixToDateTime(Kopf.Startdatum)
+            DateTimePicker.Value = UnixToDateTime(Kopf.Startdatum)
             txt_Startsaldo.Text = MinToStdMin(Kopf.Startsaldo)
             'alle anderen Controls müssen ab sofort auswertbar sein.
             cmd_Ok.Enabled = True

@@ -8,7 +8,7 @@ Public Class Form_Sonderfall
         DatePick.MinDate = UnixToDateTime(Kopf.Startdatum)
         ' Bookings cannot be dated after today.
         DatePick.MaxDate = Now()
-        DatePick.Text = Now().Date
+        DatePick.Value = Now().Date
         txt_kommentar.Text = ""
         txt_minuten.Text = ""
         cmb_vorzeichen.Text = "addieren"

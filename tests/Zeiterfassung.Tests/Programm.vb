@@ -31,7 +31,7 @@ Public Module Programm
     ''' <summary>User with 8 h Monday to Friday, flexible pause (6/9 h, 30/45 min), start date and
     ''' saldo as given; written like Form_Neuer_User does and opened by the main form's start.</summary>
     Public Function MitBenutzer(start As Date, Optional startSaldo As Integer = 0, Optional sonntag As Integer = 0) As String
-        Dim datei = Path.Combine(AppPath, "Test.db3")
+        Dim datei = AppPath & "\Test.db3"            ' joined as the program does
         Dim k As New dbKopf With {.Benutzername = "Test", .Startsaldo = startSaldo, .Startdatum = DateTimeToUnix(start.Date),
             .ArbeitsTage = 31, .Wochenarbeitszeit = 2400, .Pausenmodel = 1, .PauseFix = 30, .ZeitOhnePause = 6,
             .ZeitKurzePause = 9, .ZeitLangePause = 9, .DauerKurzePause = 30, .DauerLangePause = 45}

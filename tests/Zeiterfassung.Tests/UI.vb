@@ -56,7 +56,7 @@ Public Module UI
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name.Contains("MessageBox") Then
                 Meldungen.Add(Feld(f, "msgbox_text"))
-                Dim knopf = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Antwort)
+                Dim knopf = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Antwort OrElse b.Text.Replace("&", "") = Antwort.ToString())
                 If knopf Is Nothing Then knopf = Alle(f).OfType(Of Button).First()
                 knopf.PerformClick()
             ElseIf f.Modal AndAlso Dialog IsNot Nothing Then
@@ -87,6 +87,11 @@ Public Module UI
     Public Function Aufruf(o As Object, name As String, ParamArray args() As Object) As Object
         Return CType(Finden(o.GetType(), name), MethodInfo).Invoke(o, args)
     End Function
+
+    ''' <summary>What the window manager does when the window comes to the front (Xvfb has none).</summary>
+    Public Sub Aktivieren(f As Form)
+        Aufruf(f, "OnActivated", EventArgs.Empty)
+    End Sub
 
     Public Sub Taste(feld As Control, zeichen As Char)
         Aufruf(feld, "OnKeyPress", New KeyPressEventArgs(zeichen))

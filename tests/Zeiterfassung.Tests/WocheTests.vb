@@ -135,6 +135,7 @@ Public Class WocheTests
         For Each minuten In {"90", "30"}
             UI.Run(Sub()
                        f.Form_Hauptmenue.cmd_Sonderfall.PerformClick()
+                       Aktivieren(f.Form_Sonderfall)
                        f.Form_Sonderfall.DatePick.Value = start.AddDays(1)
                        f.Form_Sonderfall.txt_kommentar.Text = "Korrektur " & minuten
                        f.Form_Sonderfall.txt_minuten.Text = minuten
