@@ -138,8 +138,8 @@ namespace Zeiterfassung.Data
             };
             // A separate connection is obtained here rather than the shared _connection field.
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            int newId = _SQLCon.Insert(newBooking);
-            return _SQLCon.Table<Zeitbuchung>().FirstOrDefault(b => b.Id == newId);
+            _SQLCon.Insert(newBooking);
+            return _SQLCon.Table<Zeitbuchung>().FirstOrDefault(b => b.Id == newBooking.Id);
         }
 
         public void UpdateBooking(Zeitbuchung booking)
@@ -296,8 +296,8 @@ namespace Zeiterfassung.Data
                 VorlauftastenName = actionType.VorlauftastenName
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            int newId = _SQLCon.Insert(newActionType);
-            return _SQLCon.Table<Vorlauftasten>().FirstOrDefault(b => b.Id == newId);
+            _SQLCon.Insert(newActionType);
+            return _SQLCon.Table<Vorlauftasten>().FirstOrDefault(b => b.Id == newActionType.Id);
         }
 
         public void UpdateActionType(Vorlauftasten _ActionType)
@@ -322,8 +322,7 @@ namespace Zeiterfassung.Data
         public IEnumerable<Auftrag> GetAuftragsLocalsGivenProjectNr(string projectNumber)
         {
 
-            // The filter is on AuftragNr, even though the parameter is called projectNumber.
-            return _connection.Table<Auftrag>().Where(b => b.AuftragNr == projectNumber).ToList();
+            return _connection.Table<Auftrag>().Where(b => b.ProjektNumber == projectNumber).ToList();
         }
 
         public Auftrag GetAuftrag(int id)
@@ -349,8 +348,8 @@ namespace Zeiterfassung.Data
 				ProjektNumber = Auftrag.ProjektNumber
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            int newId = _SQLCon.Insert(newAuftrag);
-            return _SQLCon.Table<Auftrag>().FirstOrDefault(b => b.Id == newId.ToString());
+            _SQLCon.Insert(newAuftrag);
+            return _SQLCon.Table<Auftrag>().FirstOrDefault(b => b.Id == newAuftrag.Id);
         }
 
         public Auftrag UpdateAuftrag(Auftrag _Auftrag)
@@ -402,8 +401,8 @@ namespace Zeiterfassung.Data
             // Only the Id is carried over to the new row.
             var newKostenstellen = new Kostenstellen { Id = Kostenstellen.Id };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            int newId = _SQLCon.Insert(newKostenstellen);
-            return _SQLCon.Table<Kostenstellen>().FirstOrDefault(b => b.Id == newId);
+            _SQLCon.Insert(newKostenstellen);
+            return _SQLCon.Table<Kostenstellen>().FirstOrDefault(b => b.Id == newKostenstellen.Id);
         }
 
         public void UpdateKostenstellen(Kostenstellen _Kostenstellen)
@@ -457,8 +456,8 @@ namespace Zeiterfassung.Data
                 KundenNumber = _Kunden.KundenNumber
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            int newId = _SQLCon.Insert(newKunden);
-            return _SQLCon.Table<Kunden>().FirstOrDefault(b => b.Id == newId);
+            _SQLCon.Insert(newKunden);
+            return _SQLCon.Table<Kunden>().FirstOrDefault(b => b.Id == newKunden.Id);
         }
 
         public Kunden UpdateKunden(Kunden _Kunden)
@@ -513,8 +512,8 @@ namespace Zeiterfassung.Data
                 KundenNumber = _Projekt.KundenNumber
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            int newId = _SQLCon.Insert(newProjekt);
-            return _SQLCon.Table<Projekt>().FirstOrDefault(b => b.Id == newId);
+            _SQLCon.Insert(newProjekt);
+            return _SQLCon.Table<Projekt>().FirstOrDefault(b => b.Id == newProjekt.Id);
         }
 
         public Projekt UpdateProjekt(Projekt _Projekt)
@@ -567,8 +566,8 @@ namespace Zeiterfassung.Data
                 VorlauftastenName = _Vorlauftasten.VorlauftastenName
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            int newId = _SQLCon.Insert(newVorlauftasten);
-            return _SQLCon.Table<Vorlauftasten>().FirstOrDefault(b => b.Id == newId);
+            _SQLCon.Insert(newVorlauftasten);
+            return _SQLCon.Table<Vorlauftasten>().FirstOrDefault(b => b.Id == newVorlauftasten.Id);
         }
 
         public Vorlauftasten UpdateVorlauftasten(Vorlauftasten _Vorlauftasten)
@@ -627,8 +626,8 @@ namespace Zeiterfassung.Data
                 GrouppeNr = _AuftragPositionen.GrouppeNr
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            int newId = _SQLCon.Insert(newAuftragPositionen);
-            return _SQLCon.Table<AuftragPositionen>().FirstOrDefault(b => b.Id == newId);
+            _SQLCon.Insert(newAuftragPositionen);
+            return _SQLCon.Table<AuftragPositionen>().FirstOrDefault(b => b.Id == newAuftragPositionen.Id);
         }
 
         public AuftragPositionen UpdateAuftragPositionen(AuftragPositionen _AuftragPositionen)
@@ -646,7 +645,6 @@ namespace Zeiterfassung.Data
                 try
                 {
                     _connection.DeleteAll<AuftragPositionen>();
-                    _connection.Commit();
                 }
                 catch (Exception err){}
             }
@@ -670,14 +668,14 @@ namespace Zeiterfassung.Data
             return _connection.Table<FlexKostenstellen>().Select(b => b).ToList();
         }
 
-        public Kostenstellen GetFlexKostenstellen(int id)
+        public FlexKostenstellen GetFlexKostenstellen(int id)
         {
-            return _connection.Table<Kostenstellen>().FirstOrDefault(b => b.Id == id);
+            return _connection.Table<FlexKostenstellen>().FirstOrDefault(b => b.Id == id);
         }
 
         public void DeleteFlexKostenstellen(int id)
         {
-            _connection.Delete<Kostenstellen>(id);
+            _connection.Delete<FlexKostenstellen>(id);
         }
 
         public FlexKostenstellen AddFlexKostenstellen(FlexKostenstellen FlexKostenstellen)
@@ -685,8 +683,8 @@ namespace Zeiterfassung.Data
             // Only the Id is carried over to the new row.
             var newFlexKostenstellen = new FlexKostenstellen { Id = FlexKostenstellen.Id };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            int newId = _SQLCon.Insert(newFlexKostenstellen);
-            return _SQLCon.Table<FlexKostenstellen>().FirstOrDefault(b => b.Id == newId);
+            _SQLCon.Insert(newFlexKostenstellen);
+            return _SQLCon.Table<FlexKostenstellen>().FirstOrDefault(b => b.Id == newFlexKostenstellen.Id);
         }
 
         public void UpdateFlexKostenstellen(FlexKostenstellen _FlexKostenstellen)

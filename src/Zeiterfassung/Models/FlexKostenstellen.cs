@@ -1,0 +1,10 @@
+using SQLite;
+
+namespace Zeiterfassung.Models
+{
+    public class FlexKostenstellen
+    {
+        [PrimaryKey]
+        public int Id { get; set; }
+    }
+}

@@ -1,0 +1,42 @@
+using System;
+using Xamarin.Forms;
+using Zeiterfassung.Data;
+using Zeiterfassung.Models;
+using Zeiterfassung.Services;
+using Zeiterfassung.Services.Interface;
+using Zeiterfassung.ViewModels.Base;
+
+namespace Zeiterfassung.ViewModels
+{
+    /// <summary>
+    /// Books the chosen customer's project, order and activity (BuchungssatzSummaryViewModel).
+    /// </summary>
+    public class BuchungssatzProjektViewModel : ViewModelBase
+    {
+        public Kunden Kunden => BuchungssatzSummaryViewModel.Kunden;
+        public Projekt Projekt => BuchungssatzSummaryViewModel.Projekt;
+        public Auftrag Auftrag => BuchungssatzSummaryViewModel.Auftrag;
+        public AuftragPositionen AuftragPositionen => BuchungssatzSummaryViewModel.AuftragPositionen;
+
+        public Zeitbuchung Speichern()
+        {
+            var handyIMEI = UtilityService.StringToHex(DependencyService.Get<ISettingsService>().GetSettings().Handy.IMEI);
+            var buchung = new Zeitbuchung
+            {
+                PersNr = UtilityService.StringToHex(DeviceUserInfoViewModel.DeviceUserInfo.PersonalNumber.ToString()),
+                DateEntered = DateTime.Now.Date.ToString("yyyyMMdd"),
+                BookingTime = $"{DateTime.Now.Ticks}",
+                BookingDate = DateTime.Now.Date,
+                Zeit = DateTime.Now,
+                Status = (int)CommonConstants.ProjectStatus.Auftrag,
+                Terminal = handyIMEI,
+                HandyImei = handyIMEI,
+                ProjectId = Projekt?.Id ?? 0,
+                OrderNumber = Auftrag?.AuftragNr,
+                ActivityId = AuftragPositionen?.Id ?? 0,
+                Memo = string.Empty
+            };
+            return new BuchungService(new ZeiterfassungDb()).SaveBuchung(buchung);
+        }
+    }
+}

@@ -1,0 +1,8 @@
+using Zeiterfassung.ViewModels.Base;
+
+namespace Zeiterfassung.ViewModels
+{
+    public class MainMenuViewModel : ViewModelBase
+    {
+    }
+}

@@ -1,0 +1,28 @@
+using System.Collections.Generic;
+using System.Linq;
+using Zeiterfassung.Data;
+using Zeiterfassung.Models;
+using Zeiterfassung.ViewModels.Base;
+
+namespace Zeiterfassung.ViewModels
+{
+    public class TaetigkeitenViewModel : ViewModelBase
+    {
+        private IList<AuftragPositionen> _AuftragPositionens;
+
+        public IList<AuftragPositionen> AuftragPositionens
+        {
+            get { return _AuftragPositionens; }
+            set
+            {
+                _AuftragPositionens = value;
+                OnPropertyChanged("AuftragPositionens");
+            }
+        }
+
+        public void GetAuftragPositionensLocal()
+        {
+            AuftragPositionens = new ZeiterfassungDb().GetAuftragPositionens().ToList();
+        }
+    }
+}
