@@ -20,6 +20,7 @@ Public Module Programm
                    iniFile = Path.Combine(AppPath, "Arbeitszeiterfassung.ini")
                    sqliteUserDatei = ""
                    prgDemo = True
+                   My.MySettings.Default.backgroundColor = Drawing.Color.FromArgb(224, 224, 224)
                    Kopf = New dbKopf
                End Sub)
         UI.Meldungen.Clear()
