@@ -16,4 +16,20 @@ Public Class StartTests
         Assert.Empty(UI.Meldungen)
         Assert.True(File.Exists(Path.Combine(ordner, "version.ini")))
     End Sub
+
+    <Fact>
+    Public Sub Ohne_Verbindung_und_ohne_version_ini_geht_es_zum_Hauptmenue()
+        Dim ordner = Neu()
+        File.WriteAllText(Path.Combine(ordner, "nodl"), "")
+        ' the web address goes through a proxy that refuses: no connection
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:9")
+        Try
+            Dim f = Formulare()
+            UI.Run(Sub() f.Form_Splash.Show())
+            Assert.Equal("keine Internetverbindung", Hole(Function() f.Form_Splash.lbl_Status.Text))
+            Warten(Function() f.Form_Hauptmenue.Visible)
+        Finally
+            Environment.SetEnvironmentVariable("http_proxy", Nothing)
+        End Try
+    End Sub
 End Class
