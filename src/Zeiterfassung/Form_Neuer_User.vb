@@ -188,12 +188,14 @@ Public Class Form_Neuer_User
         ' Closing is cancelled and the form is only hidden, so this instance is reused. Clearing
         ' activateSperre makes the next activation reload the fields.
         e.Cancel = True
+        If neuerBenutzer Then sqliteUserDatei = AppPath & "\" & letzterBenutzerDatei
         activateSperre = False
         Form_Hauptmenue.Show()
         Me.Hide()
     End Sub
 
     Private Sub cmd_Abbruch_Click(sender As Object, e As EventArgs) Handles cmd_Abbruch.Click
+        If neuerBenutzer Then sqliteUserDatei = AppPath & "\" & letzterBenutzerDatei
         ' The next opening starts in new-user mode unless the caller sets neuerBenutzer first.
         neuerBenutzer = True
         activateSperre = False
@@ -290,6 +292,7 @@ Public Class Form_Neuer_User
             If Tag_create_table(sqliteUserDatei) Then
             End If
             MsgBox("Der Benutzer wurde angelegt und kann gelanden werden.", vbInformation, "Hinweis")
+            sqliteUserDatei = AppPath & "\" & letzterBenutzerDatei       ' the shown user stays the one written to
         Else
             MsgBox("Die Änderungen wurden gespeichert und sind ab morgen aktiv.", vbInformation, "Hinweis")
         End If

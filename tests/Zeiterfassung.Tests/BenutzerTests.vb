@@ -5,9 +5,9 @@ Public Class BenutzerTests
     <Fact>
     Public Sub Benutzer_anlegen_legt_die_Datenbank_an()
         Dim ordner = Neu()
+        Dim geladen = MitBenutzer(Today)
         Dim f = Formulare()
         UI.Run(Sub()
-                   f.Form_Hauptmenue.Show()
                    f.Form_Hauptmenue.Menü_Benutzer_anlegen.PerformClick()
                    Aktivieren(f.Form_Neuer_User)
                End Sub)
@@ -34,6 +34,14 @@ Public Class BenutzerTests
         Assert.Equal(300L, Wert(datei, "select tagesSaldo from Saldo where id = 1"))
         Assert.Equal(0L, Wert(datei, "select count(*) from Tag"))
         Assert.True(Hole(Function() f.Form_Hauptmenue.Visible And Not f.Form_Neuer_User.Visible))
+        ' the shown user is still the one whose times are written
+        UI.Run(Sub()
+                   Dim heute = CType(Feld(f.Form_Hauptmenue, "zeitFeld"), TextBox())((Today.DayOfWeek + 6) Mod 7 * 6 + 1)
+                   heute.Text = "08:00"
+                   Taste(heute, ChrW(13))
+               End Sub)
+        Assert.Equal(1L, Wert(geladen, "select count(*) from Tag"))
+        Assert.Equal(0L, Wert(datei, "select count(*) from Tag"))
     End Sub
 
     <Fact>
