@@ -56,7 +56,6 @@ Public Class BenutzerTests
         Assert.Equal("", New INIDatei().WertLesen(iniFile, "user", "LETZTER BENUTZER", "x", 1024))
 
         UI.Dialog = Sub(dlg)
-                        UI.Dialog = Nothing
                         Dim name = Alle(dlg).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.Visible)
                         name.Text = Path.Combine(ordner, "Zweiter.db3")
                         Alle(dlg).OfType(Of Button).First(Function(b) b.Text.Contains("Open") OrElse b.Text.Contains("Öffnen")).PerformClick()

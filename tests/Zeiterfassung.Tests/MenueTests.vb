@@ -93,7 +93,6 @@ Public Class MenueTests
         Dim f = Formulare()
         Dim gewaehlt As Drawing.Color
         UI.Dialog = Sub(dlg)
-                        UI.Dialog = Nothing
                         Dim farbe = Function(c As Control) CType(c.GetType().GetProperty("InternalColor").GetValue(c), Drawing.Color)
                         Dim feld = Alle(dlg).First(Function(c) c.GetType().Name = "SmallColorControl" AndAlso farbe(c).A = 255 AndAlso farbe(c).G < 200)
                         gewaehlt = farbe(feld)

@@ -54,14 +54,19 @@ Public Module UI
 
     Private Sub Waechter_Tick(sender As Object, e As EventArgs) Handles Waechter.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name.Contains("MessageBox") Then
-                Meldungen.Add(Feld(f, "msgbox_text"))
-                Dim knopf = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Antwort OrElse b.Text.Replace("&", "") = Antwort.ToString())
-                If knopf Is Nothing Then knopf = Alle(f).OfType(Of Button).First()
-                knopf.PerformClick()
-            ElseIf f.Modal AndAlso Dialog IsNot Nothing Then
-                Dialog(f)
-            End If
+            ' a dialog still being built is tried again on the next tick
+            Try
+                If f.GetType().Name.Contains("MessageBox") Then
+                    Dim knopf = Alle(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Antwort OrElse b.Text.Replace("&", "") = Antwort.ToString())
+                    If knopf Is Nothing Then knopf = Alle(f).OfType(Of Button).First()
+                    Meldungen.Add(Feld(f, "msgbox_text"))
+                    knopf.PerformClick()
+                ElseIf f.Modal AndAlso f.Visible AndAlso Dialog IsNot Nothing Then
+                    Dialog(f)
+                    Dialog = Nothing
+                End If
+            Catch ex As Exception
+            End Try
         Next
     End Sub
 
