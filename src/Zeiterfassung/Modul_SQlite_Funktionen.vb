@@ -326,7 +326,8 @@ Module Modul_SQlite_Funktionen
                 sqlcmd.CommandText += 0 & ","
                 sqlcmd.CommandText += 0 & ","
                 sqlcmd.CommandText += 0 & ","
-                ' The array is indexed Monday = 1 to Sunday = 7, as Kopf_read_table fills it. Example: StundenAmTag(1) = 480 gives tagesSoll 480 and tagesSaldo -480
+                ' The array is indexed Monday = 1 to Sunday = 7, as Kopf_read_table fills it.
+                ' Example: StundenAmTag(1) = 480 gives tagesSoll 480 and tagesSaldo -480
                 ' for a Monday, until the real times are written.
                 sqlcmd.CommandText += fnKopf.StundenAmTag(Weekday(UnixToDateTime(newDatum), FirstDayOfWeek.Monday)) & ","
                 sqlcmd.CommandText += (fnKopf.StundenAmTag(Weekday(UnixToDateTime(newDatum), FirstDayOfWeek.Monday)) * -1) & ","
