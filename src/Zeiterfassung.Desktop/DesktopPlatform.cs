@@ -15,6 +15,7 @@ namespace Zeiterfassung.Desktop
         {
             XamarinPlatform.Platform.Init();
             DependencyService.Register<ISettingsService, DesktopSettingsService>();
+            DependencyService.Register<IWinPhoneWebServicesClient, DesktopWebServicesClient>();
             DependencyService.RegisterSingleton<ISqLite>(sqLite);
             if (sqLite.IsNew)
             {

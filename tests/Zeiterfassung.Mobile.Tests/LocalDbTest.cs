@@ -1,10 +1,13 @@
 using System;
 using System.IO;
+using System.Net;
+using System.Net.Sockets;
 using Xamarin.Forms;
 using Xunit;
 using Zeiterfassung.Data;
 using Zeiterfassung.Data.Interface;
 using Zeiterfassung.Desktop;
+using Zeiterfassung.Models;
 
 // The app keeps its services and choices in static state: tests run one after another.
 [assembly: CollectionBehavior(DisableTestParallelization = true)]
@@ -22,6 +25,18 @@ namespace Zeiterfassung.Mobile.Tests
         {
             DesktopPlatform.Init(new DesktopSqLite(DbPath));
             Db = new ZeiterfassungDb();
+            // No test calls the seeded server address: a free port of this machine, where nothing
+            // answers until a test starts the stand-in server there.
+            Db.UpdateSystemSettings(new SystemSettings { WebServiceBaseUrl = $"http://127.0.0.1:{FreePort()}/" });
+        }
+
+        protected static int FreePort()
+        {
+            var listener = new TcpListener(IPAddress.Loopback, 0);
+            listener.Start();
+            var port = ((IPEndPoint)listener.LocalEndpoint).Port;
+            listener.Stop();
+            return port;
         }
 
         protected ZeiterfassungDb Db { get; }

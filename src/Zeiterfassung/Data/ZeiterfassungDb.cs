@@ -218,7 +218,7 @@ namespace Zeiterfassung.Data
         public int UpdateSystemSettings(SystemSettings systemSettings)
         {
             // Settings are a single row. If none exists, the whole object is inserted, otherwise
-            // only the web service URL is copied onto the existing row.
+            // the web service URL and the last-sync time are copied onto the existing row.
             var settings = _connection.Table<SystemSettings>().FirstOrDefault();
 
             if (settings == null)
@@ -228,6 +228,7 @@ namespace Zeiterfassung.Data
             }
 
             settings.WebServiceBaseUrl = systemSettings.WebServiceBaseUrl;
+            settings.DateLastSynced = systemSettings.DateLastSynced;
             return _connection.Update(settings);
         }
 

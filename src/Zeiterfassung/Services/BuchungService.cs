@@ -20,9 +20,31 @@ namespace Zeiterfassung.Services
             _zeiterfassungDb = zeiterfassungDb;
         }
 
+        /// <summary>
+        /// Saves the booking locally and posts it to the server when it can be reached; otherwise it
+        /// stays local, not PostedToServer, until UpdateServerWithOfflineData.
+        /// </summary>
         public Zeitbuchung SaveBuchung(Zeitbuchung buchung)
         {
-            return _zeiterfassungDb.AddBooking(buchung);
+            var saved = _zeiterfassungDb.AddBooking(buchung);
+            try
+            {
+                PostBuchung(_zeiterfassungDb, saved);
+            }
+            catch (Exception)
+            {
+            }
+            return saved;
+        }
+
+        /// <summary>
+        /// Posts one booking (api/Zeitbuchung) and marks it PostedToServer.
+        /// </summary>
+        public static void PostBuchung(ZeiterfassungDb db, Zeitbuchung buchung)
+        {
+            UtilityService.PostToServer("api/Zeitbuchung", buchung);
+            buchung.PostedToServer = 1;
+            db.UpdateBooking(buchung);
         }
 
         /// <summary>
@@ -38,12 +60,19 @@ namespace Zeiterfassung.Services
         }
 
         /// <summary>
-        /// The person's bookings of the day on the server. The web service client comes with the
-        /// web-service issue; until then no server is reached and the list is empty.
+        /// The person's bookings of the day on the server (api/Zeitbuchung/{PersNr hex}/{yyyyMMdd});
+        /// empty when the server can't be reached.
         /// </summary>
         public static List<Zeitbuchung> GetServerBuchungs(string personalNumber, DateTime day)
         {
-            return new List<Zeitbuchung>();
+            try
+            {
+                return UtilityService.GetFromServer<List<Zeitbuchung>>($"api/Zeitbuchung/{UtilityService.StringToHex(personalNumber)}/{day:yyyyMMdd}");
+            }
+            catch (Exception)
+            {
+                return new List<Zeitbuchung>();
+            }
         }
 
         public static string BuchungsHtml()

@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.Linq;
 using Zeiterfassung.Data;
 using Zeiterfassung.Models;
+using Zeiterfassung.Services;
 using Zeiterfassung.ViewModels.Base;
 
 namespace Zeiterfassung.ViewModels
@@ -40,6 +41,14 @@ namespace Zeiterfassung.ViewModels
             Auftrags = string.IsNullOrEmpty(text)
                 ? _localAuftrags
                 : _localAuftrags.Where(a => (a.AuftragNr + " " + a.AuftragName).IndexOf(text, StringComparison.OrdinalIgnoreCase) >= 0).ToList();
+        }
+
+        /// <summary>
+        /// The list from the server (api/Auftrag), stored in the local database.
+        /// </summary>
+        public void RefreshAuftragsFromServer()
+        {
+            Auftrags = new ZeiterfassungDb().UpdateAuftrags(UtilityService.GetFromServer<List<Auftrag>>("api/Auftrag")).ToList();
         }
     }
 }

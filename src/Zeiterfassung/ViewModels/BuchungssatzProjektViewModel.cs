@@ -1,4 +1,5 @@
 using System;
+using System.Linq;
 using Xamarin.Forms;
 using Zeiterfassung.Data;
 using Zeiterfassung.Models;
@@ -17,6 +18,35 @@ namespace Zeiterfassung.ViewModels
         public Projekt Projekt => BuchungssatzSummaryViewModel.Projekt;
         public Auftrag Auftrag => BuchungssatzSummaryViewModel.Auftrag;
         public AuftragPositionen AuftragPositionen => BuchungssatzSummaryViewModel.AuftragPositionen;
+
+        public bool IsConnected { get; private set; }
+
+        /// <summary>
+        /// Connected when the time-clock service at the set address answers.
+        /// </summary>
+        public void CheckIfThereIsInternetConnection()
+        {
+            try
+            {
+                IsConnected = DependencyService.Get<IWinPhoneWebServicesClient>().GetData(UtilityService.ServerUrl(string.Empty)).IsSuccessStatusCode;
+            }
+            catch (Exception)
+            {
+                IsConnected = false;
+            }
+        }
+
+        /// <summary>
+        /// Posts the bookings saved while the server could not be reached, marking each one posted.
+        /// </summary>
+        public void UpdateServerWithOfflineData()
+        {
+            var db = new ZeiterfassungDb();
+            foreach (var buchung in db.GetBookings().Where(b => b.PostedToServer == 0).ToList())
+            {
+                BuchungService.PostBuchung(db, buchung);
+            }
+        }
 
         public Zeitbuchung Speichern()
         {

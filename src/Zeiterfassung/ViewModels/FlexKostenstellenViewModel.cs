@@ -2,6 +2,7 @@ using System.Collections.Generic;
 using System.Linq;
 using Zeiterfassung.Data;
 using Zeiterfassung.Models;
+using Zeiterfassung.Services;
 using Zeiterfassung.ViewModels.Base;
 
 namespace Zeiterfassung.ViewModels
@@ -23,6 +24,14 @@ namespace Zeiterfassung.ViewModels
         public void GetFlexKostenstellensFromLocalDb()
         {
             FlexKostenstellens = new ZeiterfassungDb().GetFlexKostenstellens().ToList();
+        }
+
+        /// <summary>
+        /// The list from the server (api/FlexKostenstellen), stored in the local database.
+        /// </summary>
+        public void RefreshFlexKostenstellensFromServer()
+        {
+            FlexKostenstellens = new ZeiterfassungDb().UpdateFlexKostenstellens(UtilityService.GetFromServer<List<FlexKostenstellen>>("api/FlexKostenstellen")).ToList();
         }
     }
 }

@@ -2,6 +2,7 @@ using System.Collections.Generic;
 using System.Linq;
 using Zeiterfassung.Data;
 using Zeiterfassung.Models;
+using Zeiterfassung.Services;
 using Zeiterfassung.ViewModels.Base;
 
 namespace Zeiterfassung.ViewModels
@@ -23,6 +24,14 @@ namespace Zeiterfassung.ViewModels
         public void GetKostenstellensFromLocalDb()
         {
             Kostenstellens = new ZeiterfassungDb().GetKostenstellens().ToList();
+        }
+
+        /// <summary>
+        /// The list from the server (api/Kostenstellen), stored in the local database.
+        /// </summary>
+        public void RefreshKostenstellensFromServer()
+        {
+            Kostenstellens = new ZeiterfassungDb().UpdateKostenstellens(UtilityService.GetFromServer<List<Kostenstellen>>("api/Kostenstellen")).ToList();
         }
     }
 }

@@ -2,6 +2,7 @@ using System.Collections.Generic;
 using System.Linq;
 using Zeiterfassung.Data;
 using Zeiterfassung.Models;
+using Zeiterfassung.Services;
 using Zeiterfassung.ViewModels.Base;
 
 namespace Zeiterfassung.ViewModels
@@ -23,6 +24,14 @@ namespace Zeiterfassung.ViewModels
         public void GetKundensFromLocalDb()
         {
             Kundens = new ZeiterfassungDb().GetKundens().ToList();
+        }
+
+        /// <summary>
+        /// The list from the server (api/Kunden), stored in the local database.
+        /// </summary>
+        public void RefreshKundensFromServer()
+        {
+            Kundens = new ZeiterfassungDb().UpdateKundens(UtilityService.GetFromServer<List<Kunden>>("api/Kunden")).ToList();
         }
     }
 }

@@ -2,6 +2,7 @@ using System.Collections.Generic;
 using System.Linq;
 using Zeiterfassung.Data;
 using Zeiterfassung.Models;
+using Zeiterfassung.Services;
 using Zeiterfassung.ViewModels.Base;
 
 namespace Zeiterfassung.ViewModels
@@ -23,6 +24,14 @@ namespace Zeiterfassung.ViewModels
         public void GetProjektsFromLocalDb()
         {
             Projekts = new ZeiterfassungDb().GetProjekts().ToList();
+        }
+
+        /// <summary>
+        /// The list from the server (api/Projekt), stored in the local database.
+        /// </summary>
+        public void RefreshProjektsFromServer()
+        {
+            Projekts = new ZeiterfassungDb().UpdateProjekts(UtilityService.GetFromServer<List<Projekt>>("api/Projekt")).ToList();
         }
     }
 }

@@ -15,7 +15,10 @@ namespace Zeiterfassung.ViewModels
 
         public void Speichern()
         {
-            new ZeiterfassungDb().UpdateSystemSettings(new SystemSettings { WebServiceBaseUrl = WebServiceBaseUrl });
+            var db = new ZeiterfassungDb();
+            var settings = db.GetSystemSettings() ?? new SystemSettings();
+            settings.WebServiceBaseUrl = WebServiceBaseUrl;
+            db.UpdateSystemSettings(settings);
         }
     }
 }

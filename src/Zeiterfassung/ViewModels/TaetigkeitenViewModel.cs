@@ -2,6 +2,7 @@ using System.Collections.Generic;
 using System.Linq;
 using Zeiterfassung.Data;
 using Zeiterfassung.Models;
+using Zeiterfassung.Services;
 using Zeiterfassung.ViewModels.Base;
 
 namespace Zeiterfassung.ViewModels
@@ -23,6 +24,14 @@ namespace Zeiterfassung.ViewModels
         public void GetAuftragPositionensLocal()
         {
             AuftragPositionens = new ZeiterfassungDb().GetAuftragPositionens().ToList();
+        }
+
+        /// <summary>
+        /// The list from the server (api/AuftragPositionen), stored in the local database.
+        /// </summary>
+        public void RefreshAuftragPositionensFromServer()
+        {
+            AuftragPositionens = new ZeiterfassungDb().UpdateAuftragPositionens(UtilityService.GetFromServer<List<AuftragPositionen>>("api/AuftragPositionen")).ToList();
         }
     }
 }

@@ -2,6 +2,7 @@ using System.Collections.Generic;
 using System.Linq;
 using Zeiterfassung.Data;
 using Zeiterfassung.Models;
+using Zeiterfassung.Services;
 using Zeiterfassung.ViewModels.Base;
 
 namespace Zeiterfassung.ViewModels
@@ -23,6 +24,14 @@ namespace Zeiterfassung.ViewModels
         public void GetVorlauftastensLocal()
         {
             Vorlauftastens = new ZeiterfassungDb().GetVorlauftastens().ToList();
+        }
+
+        /// <summary>
+        /// The list from the server (api/Vorlauftasten), stored in the local database.
+        /// </summary>
+        public void RefreshVorlauftastensFromServer()
+        {
+            Vorlauftastens = new ZeiterfassungDb().UpdateVorlauftastens(UtilityService.GetFromServer<List<Vorlauftasten>>("api/Vorlauftasten")).ToList();
         }
     }
 }
