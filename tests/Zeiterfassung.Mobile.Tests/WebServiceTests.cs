@@ -1,0 +1,118 @@
+using System;
+using System.IO;
+using System.Linq;
+using System.Text.Json;
+using Microsoft.AspNetCore.Builder;
+using Xamarin.Forms;
+using Xunit;
+using Zeiterfassung.Models;
+using Zeiterfassung.Services;
+using Zeiterfassung.Services.Interface;
+using Zeiterfassung.ViewModels;
+using Zeiterfassung.WebService;
+
+namespace Zeiterfassung.Mobile.Tests
+{
+    public class WebServiceTests : LocalDbTest
+    {
+        /// <summary>
+        /// The stand-in server on 127.0.0.1 with the given data, and the app pointed at it through
+        /// its own setting.
+        /// </summary>
+        WebApplication StartServer(object data, int port)
+        {
+            var file = Path.GetTempFileName();
+            File.WriteAllText(file, JsonSerializer.Serialize(data));
+            new SystemSettingsViewModel { WebServiceBaseUrl = $"http://127.0.0.1:{port}" }.Speichern();
+            var server = WebServiceStandIn.Start(port, file);
+            File.Delete(file);
+            return server;
+        }
+
+        [Fact]
+        public void EinstellungenUpdateFillsTheListsAndTheDeviceRowNotLicensed()
+        {
+            var imei = DependencyService.Get<ISettingsService>().GetSettings().Handy.IMEI;
+            using var server = StartServer(new
+            {
+                Vorlauftasten = new[] { new Vorlauftasten { Id = 1, VorlauftastenName = "Pause" } },
+                Kunden = new[] { new Kunden { Id = 2, KundenName = "Müller" } },
+                Projekt = new[] { new Projekt { Id = 3 } },
+                Auftrag = new[] { new Auftrag { Id = "A4" } },
+                AuftragPositionen = new[] { new AuftragPositionen { Id = 5 } },
+                Kostenstellen = new[] { new Kostenstellen { Id = 6 } },
+                FlexKostenstellen = new[] { new FlexKostenstellen { Id = 7 } },
+                DeviceUserInfo = new[] { new DeviceUserInfo { Imei = imei, PersonalNumber = 4711, FirstName = "Erika", Licenced = true, LicenceLevel = 6 } }
+            }, FreePort());
+            var lastSynced = Db.GetSystemSettings().DateLastSynced;
+
+            // As SystemSettingsMenuView's "Einstellungen Update" calls them.
+            new SystemSettingsMenuViewModel().UpdateSettings();
+            new VorlauftastenViewModel().RefreshVorlauftastensFromServer();
+            new KundenViewModel().RefreshKundensFromServer();
+            new ProjektViewModel().RefreshProjektsFromServer();
+            new AuftragViewModel().RefreshAuftragsFromServer();
+            new TaetigkeitenViewModel().RefreshAuftragPositionensFromServer();
+            new KostenstellenViewModel().RefreshKostenstellensFromServer();
+            new FlexKostenstellenViewModel().RefreshFlexKostenstellensFromServer();
+
+            Assert.Equal("Pause", Assert.Single(Db.GetVorlauftastens()).VorlauftastenName);
+            Assert.Equal("Müller", Assert.Single(Db.GetKundens()).KundenName);
+            Assert.Equal(3, Assert.Single(Db.GetProjekts()).Id);
+            Assert.Equal("A4", Assert.Single(Db.GetAuftrags()).Id);
+            Assert.Equal(5, Assert.Single(Db.GetAuftragPositionens()).Id);
+            Assert.Equal(6, Assert.Single(Db.GetKostenstellens()).Id);
+            Assert.Equal(7, Assert.Single(Db.GetFlexKostenstellens()).Id);
+            var device = DeviceUserInfoViewModel.DeviceUserInfo;
+            Assert.Equal((4711, "Erika", false, 0), (device.PersonalNumber, device.FirstName, device.Licenced, device.LicenceLevel));
+            Assert.True(Db.GetSystemSettings().DateLastSynced > lastSynced);
+        }
+
+        [Fact]
+        public void ClockInReachesTheServerAndTodaysListShowsItOnce()
+        {
+            using var server = StartServer(new { }, FreePort());
+            var vm = new ZeitBuchungViewModel();
+
+            vm.KommtCommand.Execute(null);
+
+            Assert.Equal(-1, Assert.Single(BuchungService.GetServerBuchungs("0", DateTime.Today)).Status);
+            Assert.Equal(1, Assert.Single(Db.GetBookings()).PostedToServer);
+            Assert.Single(vm.BuchungList);
+        }
+
+        [Fact]
+        public void WithTheServerDownABookingStaysLocalUntilUpdateServerWithOfflineData()
+        {
+            // The address set by the test base: nothing answers there yet.
+            var port = new Uri(Db.GetSystemSettings().WebServiceBaseUrl).Port;
+            new ZeitBuchungViewModel().KommtCommand.Execute(null);
+            Assert.Equal(0, Assert.Single(Db.GetBookings()).PostedToServer);
+
+            using var server = StartServer(new { }, port);
+            var vm = new BuchungssatzProjektViewModel();
+            vm.CheckIfThereIsInternetConnection();
+            Assert.True(vm.IsConnected);
+            vm.UpdateServerWithOfflineData();
+
+            Assert.Single(BuchungService.GetServerBuchungs("0", DateTime.Today));
+            Assert.Equal(1, Assert.Single(Db.GetBookings()).PostedToServer);
+        }
+
+        [Fact]
+        public void AWrongServerAddressFailsTheUpdateAndLocalDataStays()
+        {
+            Db.UpdateKundens(new[] { new Kunden { Id = 1, KundenName = "Lokal" } });
+            // The address set by the test base: nothing answers there. The page catches the failure.
+            Assert.ThrowsAny<Exception>(() => new SystemSettingsMenuViewModel().UpdateSettings());
+            Assert.ThrowsAny<Exception>(() => new KundenViewModel().RefreshKundensFromServer());
+            var vm = new BuchungssatzProjektViewModel();
+            vm.CheckIfThereIsInternetConnection();
+
+            Assert.False(vm.IsConnected);
+            Assert.Empty(BuchungService.GetServerBuchungs("0", DateTime.Today));
+            Assert.Equal("Lokal", Assert.Single(Db.GetKundens()).KundenName);
+            Assert.NotNull(DeviceUserInfoViewModel.DeviceUserInfo);
+        }
+    }
+}
