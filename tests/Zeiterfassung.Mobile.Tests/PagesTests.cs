@@ -19,8 +19,6 @@ namespace Zeiterfassung.Mobile.Tests
     {
         public PagesTests()
         {
-            // The server address points at this machine, where no server listens.
-            Db.UpdateSystemSettings(new SystemSettings { WebServiceBaseUrl = "http://127.0.0.1:9/" });
             BuchungssatzSummaryViewModel.Kunden = null;
             BuchungssatzSummaryViewModel.Projekt = null;
             BuchungssatzSummaryViewModel.Auftrag = null;
