@@ -80,10 +80,11 @@ namespace XamarinPlatform
         public void Do(string line)
         {
             var parts = line.Trim().Split(new[] { ' ' }, 3);
+            string Arg(int i) => i < parts.Length ? parts[i] : throw new ArgumentException(Help);
             switch (parts[0])
             {
                 case "tap":
-                    var view = Find<View>(parts[1]);
+                    var view = Find<View>(Arg(1));
                     if (view is Button button)
                         button.SendClicked();
                     foreach (var tap in view.GestureRecognizers.OfType<TapGestureRecognizer>().ToList())
@@ -91,16 +92,16 @@ namespace XamarinPlatform
                     break;
                 case "row":
                     var list = Visible(Top).OfType<ListView>().FirstOrDefault() ?? throw new InvalidOperationException("no list");
-                    var index = int.Parse(parts[1]) - 1;
+                    var index = int.Parse(Arg(1)) - 1;
                     if (index < 0 || index >= Rows(list).Count)
-                        throw new ArgumentException("no row " + parts[1]);
+                        throw new ArgumentException("no row " + Arg(1));
                     list.NotifyRowTapped(index, null);
                     break;
                 case "type":
-                    Find<InputView>(parts[1]).Text = parts.Length > 2 ? parts[2] : string.Empty;
+                    Find<InputView>(Arg(1)).Text = parts.Length > 2 ? parts[2] : string.Empty;
                     break;
                 case "date":
-                    Find<DatePicker>(parts[1]).Date = DateTime.ParseExact(parts[2], "dd.MM.yyyy", CultureInfo.InvariantCulture);
+                    Find<DatePicker>(Arg(1)).Date = DateTime.ParseExact(Arg(2), "dd.MM.yyyy", CultureInfo.InvariantCulture);
                     break;
                 case "back":
                     _app.MainPage.SendBackButtonPressed();
@@ -117,7 +118,7 @@ namespace XamarinPlatform
         /// </summary>
         public void Print()
         {
-            _out.WriteLine($"=== {Top.GetType().Name} ({Top.Title})");
+            _out.WriteLine($"=== {Top.GetType().Name} {Top.Title}");
             foreach (var element in Visible(Top))
             {
                 if (element is ListView list)
