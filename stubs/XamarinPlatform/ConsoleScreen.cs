@@ -16,7 +16,7 @@ namespace XamarinPlatform
 {
     public class ConsoleScreen
     {
-        public const string Help = "tap NAME | row N | type NAME TEXT | date NAME dd.MM.yyyy | back | quit";
+        private const string Help = "tap NAME | row N | type NAME TEXT | date NAME dd.MM.yyyy | back | quit";
 
         private readonly Application _app;
         private readonly TextWriter _out;
