@@ -3,6 +3,8 @@
 ''' with the program's own database functions, remembered in the INI as the last user.
 ''' </summary>
 Public Module Programm
+    Private vorher As String
+
     Friend Function Formulare() As My.MyProject.MyForms
         Return Hole(Function() My.MyProject.Forms)
     End Function
@@ -19,10 +21,16 @@ Public Module Programm
                    Directory.CreateDirectory(AppPath)
                    iniFile = Path.Combine(AppPath, "Arbeitszeiterfassung.ini")
                    sqliteUserDatei = ""
+                   letzterBenutzerDatei = ""
                    prgDemo = True
                    My.MySettings.Default.backgroundColor = Drawing.Color.FromArgb(224, 224, 224)
                    Kopf = New dbKopf
                End Sub)
+        Try
+            If vorher IsNot Nothing Then Directory.Delete(vorher, True)
+        Catch ex As IOException
+        End Try
+        vorher = ordner
         UI.Meldungen.Clear()
         UI.Antwort = DialogResult.Yes
         UI.Dialog = Nothing
