@@ -72,6 +72,30 @@ Public Class MenueTests
     End Sub
 
     <Fact>
+    Public Sub Datenverzeichnis_aufrufen_startet_explorer_mit_dem_Ordner()
+        Dim ordner = Neu()
+        ' a recording explorer.exe first on the PATH
+        Dim bin = Path.Combine(ordner, "bin")
+        Directory.CreateDirectory(bin)
+        File.WriteAllText(Path.Combine(bin, "explorer.exe"), "#!/bin/sh" & vbLf & "echo ""$*"" > """ & Path.Combine(ordner, "aufruf.txt") & """" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(bin, "explorer.exe")).WaitForExit()
+        Dim pfad = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & pfad)
+        Try
+            Dim f = Formulare()
+            UI.Run(Sub()
+                       f.Form_Hauptmenue.Show()
+                       f.Form_Hauptmenue.Menü_DatenVerz.PerformClick()
+                   End Sub)
+            Warten(Function() File.Exists(Path.Combine(ordner, "aufruf.txt")))
+            Threading.Thread.Sleep(200)
+            Assert.Equal("/e," & ordner, File.ReadAllText(Path.Combine(ordner, "aufruf.txt")).Trim())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", pfad)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Ueber_zeigt_Version_und_Lizenzstand_und_kehrt_zurueck()
         Neu()
         Dim f = Formulare()

@@ -132,6 +132,8 @@ Public Class WocheTests
 
     <Fact>
     Public Sub Sonderbuchung_einfuegen_und_mehrere_loeschen()
+        Dim gesamt = Function() StdMinToMin(Hole(Function() CType(Feld(f.Form_Hauptmenue, "SaldoFeld"), Label).Text))
+        Dim vorher = gesamt()
         For Each minuten In {"90", "30"}
             UI.Run(Sub()
                        f.Form_Hauptmenue.cmd_Sonderfall.PerformClick()
@@ -146,6 +148,7 @@ Public Class WocheTests
         Dim lv = f.Form_Hauptmenue.LvSonderfall
         Assert.Equal({"-01:30", "-00:30"}, Hole(Function() lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text).ToArray()))
         Assert.Equal(-120L, Wert(datei, "select sum(tagesSaldo) from Saldo where Flags = 10"))
+        Assert.Equal(vorher - 120, gesamt())
         ' Wed..Fri -8 h each and the two bookings
         Assert.Equal("-26:00", Hole(Function() CType(Feld(f.Form_Hauptmenue, "SaldoFeldWoche"), Label).Text))
         ' the list is read in again with the week
@@ -165,5 +168,6 @@ Public Class WocheTests
         Assert.Equal(0, Hole(Function() lv.Items.Count))
         Assert.Equal(0L, Wert(datei, "select count(*) from Saldo where Flags = 10"))
         Assert.Equal("-24:00", Hole(Function() CType(Feld(f.Form_Hauptmenue, "SaldoFeldWoche"), Label).Text))
+        Assert.Equal(vorher, gesamt())
     End Sub
 End Class
