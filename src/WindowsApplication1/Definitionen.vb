@@ -12,6 +12,10 @@ Module Definitionen
     Public sPfadDatenNow As String
     Public sJahrNow As String
     Public sZeitSysDirectory As String
+    ''' <summary>
+    ''' Stands for the drive root of "\ZeitSys" and "C:\Daten": the user's home folder.
+    ''' </summary>
+    Public sLaufwerk As String = Environment.GetFolderPath(Environment.SpecialFolder.UserProfile)
     Public sLizenzName As String
     Public bStartCode As Boolean
     Public iKIndex, iKIndexSpeicher, iKIndexAlt As Integer

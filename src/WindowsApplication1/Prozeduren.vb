@@ -93,8 +93,8 @@ Partial Module Prozeduren
         If My.Computer.FileSystem.DirectoryExists(sZeitSysDirectory) = False Then
             My.Computer.FileSystem.CreateDirectory(sZeitSysDirectory)
         End If
-        Config.sDatenDir = "C:\Daten\Zeiterfassung"
-        Config.sBackupDir = "C:\Daten\Backup"
+        Config.sDatenDir = sLaufwerk & "\Daten\Zeiterfassung"
+        Config.sBackupDir = sLaufwerk & "\Daten\Backup"
         Config.sZeitVerg = ""
         Config.sDatenJahr = Format(dDatum.Date.Year, "0000")
         Config.sLizenzCode = ""
@@ -230,9 +230,9 @@ Partial Module Prozeduren
         If My.Computer.FileSystem.FileExists(sPfadDaten & "\ZEinstellungen.zef") = False Then
             'anlegen
             archiv = My.Computer.FileSystem.OpenTextFileWriter(sPfadDaten & "\ZEinstellungen.zef", False)
-            ' 11 blocks of one category name plus 8 subcategory names, then 7 weekday target
-            ' times: 106 blank lines. The layout must match ZEinstellungenLesen and
-            ' ZEinstellungenSpeichern.
+            ' 11 blocks of one category name plus 8 subcategory names, 7 weekday target
+            ' times, then the active flags, start date and start overtime: 109 lines. The layout
+            ' must match ZEinstellungenLesen and ZEinstellungenSpeichern.
             For i = 1 To 11
                 archiv.WriteLine("")
                 For k = 1 To 8
@@ -243,6 +243,9 @@ Partial Module Prozeduren
             For j = 1 To 7
                 archiv.WriteLine("")
             Next j
+            archiv.WriteLine(sPassivKonten)
+            archiv.WriteLine(sStartDatum)
+            archiv.WriteLine(sStartUberzeit)
             archiv.Close()
             'neues Jahr anlegen
             JahresDatenAnlegen()
@@ -275,8 +278,6 @@ Partial Module Prozeduren
             sTagSollZeit(0) = sTagSollZeit(7)
             ' Runs only after the category names are loaded.
             iKatAnzahl = KatAnzahl()
-            ' A file made by ZEinstellungenPrufen ends before these three lines, so they read as
-            ' Nothing.
             sPassivKonten = archiv.ReadLine
             sStartDatum = archiv.ReadLine
             sStartUberzeit = archiv.ReadLine

@@ -67,7 +67,7 @@ Partial Public Class Ubersicht
         Next
 
         'Pfade der Daten- und Sicherungsverzeichnisse
-        sZeitSysDirectory = "\ZeitSys"
+        sZeitSysDirectory = sLaufwerk & "\ZeitSys"
 
         'Aktuelles Jahr berechnen
         sJahrNow = Now.Date.Year
@@ -112,6 +112,7 @@ Partial Public Class Ubersicht
             ubersichtFreieTage.Enabled = False
             ubersichtSollZeit.Enabled = False
 
+            ubersichtTimer.Stop()
             Lizenzierung.ShowDialog()
 
             Exit Sub
@@ -220,6 +221,7 @@ Partial Public Class Ubersicht
             sStartDatum = Format(Now, "dd.MM.yyyy")
             ZeitConfigAnlegen()
             ZeitConfigLesen()
+            sPfadDaten = Config.sDatenDir & "\DZeit" & dDatum.Date.Year()
             DatenStartAnlegen()
 
             ubersichtEinstellungenButton.Text = "Einstellungen"
@@ -252,7 +254,6 @@ Partial Public Class Ubersicht
 
             ' The config is read again so that paths use the directory written by setup.
             ZeitConfigLesen()
-            sPfadDaten = Config.sDatenDir & "\DZeit" & dDatum.Date.Year()
             Einstellungen.einstellungenStartDatumPicker.Value = CDate("01.01." & dDatum.Date.Year)
             sStartDatum = Format(CDate("01.01." & dDatum.Date.Year), "dd.MM.yyyy")
             sPfadDatenNow = Config.sDatenDir & "\DZeit" & sJahrNow
