@@ -434,13 +434,13 @@ Partial Module Prozeduren
         Dim iTotaStd As Integer = 0
         ' Taotal rechnen
         iTotaStd = AnzeigeVal(Ubersicht.ubersichtUKatTag_1.Text)
-        iTotaStd = iTotaStd + AnzeigeVal(Ubersicht.ubersichtUKatTag_2.Text)
-        iTotaStd = iTotaStd + AnzeigeVal(Ubersicht.ubersichtUKatTag_3.Text)
-        iTotaStd = iTotaStd + AnzeigeVal(Ubersicht.ubersichtUKatTag_4.Text)
-        iTotaStd = iTotaStd + AnzeigeVal(Ubersicht.ubersichtUKatTag_5.Text)
-        iTotaStd = iTotaStd + AnzeigeVal(Ubersicht.ubersichtUKatTag_6.Text)
-        iTotaStd = iTotaStd + AnzeigeVal(Ubersicht.ubersichtUKatTag_7.Text)
-        iTotaStd = iTotaStd + AnzeigeVal(Ubersicht.ubersichtUKatTag_8.Text)
+        iTotaStd = Summe(iTotaStd, AnzeigeVal(Ubersicht.ubersichtUKatTag_2.Text))
+        iTotaStd = Summe(iTotaStd, AnzeigeVal(Ubersicht.ubersichtUKatTag_3.Text))
+        iTotaStd = Summe(iTotaStd, AnzeigeVal(Ubersicht.ubersichtUKatTag_4.Text))
+        iTotaStd = Summe(iTotaStd, AnzeigeVal(Ubersicht.ubersichtUKatTag_5.Text))
+        iTotaStd = Summe(iTotaStd, AnzeigeVal(Ubersicht.ubersichtUKatTag_6.Text))
+        iTotaStd = Summe(iTotaStd, AnzeigeVal(Ubersicht.ubersichtUKatTag_7.Text))
+        iTotaStd = Summe(iTotaStd, AnzeigeVal(Ubersicht.ubersichtUKatTag_8.Text))
 
         'Differenz zum Alten Total
         iUKatAuswertungDiff = Summe(iTotaStd, -iUkatAuswertungAltWert)

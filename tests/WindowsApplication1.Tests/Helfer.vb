@@ -27,6 +27,7 @@ Public Module Helfer
             Using pr = Process.Start(p)
                 Dim fehler = pr.StandardError.ReadToEndAsync()
                 Dim ausgabe = pr.StandardOutput.ReadToEnd()
+                If Not pr.WaitForExit(120000) Then pr.Kill()
                 pr.WaitForExit()
                 Assert.True(pr.ExitCode = 0, name & " Lauf " & i & ": " & ausgabe & fehler.Result)
             End Using
@@ -52,6 +53,17 @@ Public Module Helfer
         Return sLaufwerk
     End Function
 
+    ''' <summary>The data folder of a year (default this year), as the program names it.</summary>
+    Public Function Jahr(Optional j As Integer = 0) As String
+        Return Ordner() & "/Daten/Zeiterfassung/DZeit" & If(j = 0, Now.Year, j)
+    End Function
+
+    ''' <summary>The lines of the day file of a date (default today).</summary>
+    Public Function TagDatei(Optional tag As Date = Nothing) As String()
+        If tag = Nothing Then tag = Now
+        Return File.ReadAllLines(Jahr(tag.Year) & "/DTag" & Format(tag.DayOfYear, "000") & ".zef")
+    End Function
+
     ''' <summary>Starts the overview as My.MyApplication does: its default instance, shown, so Load runs.</summary>
     Public Function Starte() As Ubersicht
         My.Forms.Ubersicht.Show()
@@ -60,21 +72,22 @@ Public Module Helfer
     End Function
 
     ''' <summary>
-    ''' Runs schritt; each modal dialog (MsgBox, MessageBox or form) that opens meanwhile is closed
-    ''' with the next of the given answers (OK when they run out). Returns the dialogs' captions.
-    ''' The dialog stays open a little longer than one tick of the overview's timer.
+    ''' Runs schritt; each modal dialog (MsgBox, MessageBox or form) that opens meanwhile gets the
+    ''' next of the given answers: a DialogResult closes it with that result, a Sub(f As SomeForm)
+    ''' is run on it (it fills the form in and closes it itself). OK when the answers run out. The
+    ''' newest dialog is served first, after a little more than one tick of the overview's timer.
+    ''' Returns the dialogs' captions.
     ''' </summary>
-    Public Function Antworten(schritt As Action, ParamArray antwort() As DialogResult) As List(Of String)
-        Dim titel As New List(Of String)
+    Public Function Antworten(schritt As Action, ParamArray antwort() As Object) As List(Of String)
+        Dim titel As New List(Of String), bedient As New HashSet(Of Form)
         Dim uhr As New Timer With {.Interval = 700}
         AddHandler uhr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms
-                                     If f.Modal AndAlso f.Visible Then
-                                         titel.Add(f.Text)
-                                         f.DialogResult = If(titel.Count <= antwort.Length, antwort(titel.Count - 1), DialogResult.OK)
-                                         Exit For
-                                     End If
-                                 Next
+                                 Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso Not bedient.Contains(x))
+                                 If f Is Nothing Then Return
+                                 bedient.Add(f)
+                                 titel.Add(f.Text)
+                                 Dim a = If(titel.Count <= antwort.Length, antwort(titel.Count - 1), DialogResult.OK)
+                                 If TypeOf a Is DialogResult Then f.DialogResult = a Else CType(a, [Delegate]).DynamicInvoke(f)
                              End Sub
         uhr.Start()
         Try
@@ -85,10 +98,35 @@ Public Module Helfer
         Return titel
     End Function
 
-    ''' <summary>First start as a user does it: the licence notice is closed, then "Einrichten" and Einstellungen closed.</summary>
+    ''' <summary>A user's click on a control, labels included: its Click handlers run.</summary>
+    Public Sub Klick(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Types into a box as a user does: focus in, text, focus on to danach (GotFocus/LostFocus run).</summary>
+    Public Sub Tippe(feld As Control, text As String, Optional danach As Control = Nothing)
+        feld.Focus()
+        feld.Text = text
+        If danach Is Nothing Then danach = My.Forms.Ubersicht.ubersichtDateTimePicker
+        danach.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' First start as a user does it: the licence notice is closed, "Einrichten" clicked, and in
+    ''' the Einstellungen that opens, category 1 "Projekt" with sub-categories "Planung" and "Bau"
+    ''' and category 2 "Büro" are entered and saved. Returns the overview.
+    ''' </summary>
     Public Function Eingerichtet() As Ubersicht
-        Dim u = Antworten(AddressOf Starte).Count
-        Antworten(Sub() My.Forms.Ubersicht.ubersichtEinstellungenButton.PerformClick())
+        Antworten(AddressOf Starte)
+        Antworten(Sub() My.Forms.Ubersicht.ubersichtEinstellungenButton.PerformClick(),
+                  Sub(e As Einstellungen)
+                      Tippe(e.einstellungenKatEingabe_1, "Projekt", e.einstellungenKatEingabe_2)
+                      Tippe(e.einstellungenKatEingabe_2, "Büro", e.einstellungenKatEingabe_1)
+                      Tippe(e.einstellungenUKatEingabe_1, "Planung", e.einstellungenUKatEingabe_2)
+                      Tippe(e.einstellungenUKatEingabe_2, "Bau", e.einstellungenSpeichernButton)
+                      e.einstellungenSpeichernButton.PerformClick()
+                  End Sub)
+        My.Forms.Ubersicht.Activate()
         Return My.Forms.Ubersicht
     End Function
 End Module
