@@ -226,8 +226,6 @@ Partial Module Prozeduren
 
         ' test ob total istzeit mit total umbuchungen übereinstimmt
         Select Case iEditKatNr
-            ' Only categories 0 to 8 are compared. For 9 to 11 no Case matches, and the result
-            ' stays True.
             Case 0
                 If Val(ZeitEditor.editorKatZeit_0.Text) <> KatUmbuchungstotal Then
                     bEditFehlerfrei = False
@@ -293,6 +291,27 @@ Partial Module Prozeduren
                     GoTo 1001
                 Else
                     zFormatedKatUmbuchTotal = Format(Val(ZeitEditor.editorKatZeit_8.Text), "0000")
+                End If
+            Case 9
+                If Val(ZeitEditor.editorKatZeit_9.Text) <> KatUmbuchungstotal Then
+                    bEditFehlerfrei = False
+                    GoTo 1001
+                Else
+                    zFormatedKatUmbuchTotal = Format(Val(ZeitEditor.editorKatZeit_9.Text), "0000")
+                End If
+            Case 10
+                If Val(ZeitEditor.editorKatZeit_10.Text) <> KatUmbuchungstotal Then
+                    bEditFehlerfrei = False
+                    GoTo 1001
+                Else
+                    zFormatedKatUmbuchTotal = Format(Val(ZeitEditor.editorKatZeit_10.Text), "0000")
+                End If
+            Case 11
+                If Val(ZeitEditor.editorKatZeit_11.Text) <> KatUmbuchungstotal Then
+                    bEditFehlerfrei = False
+                    GoTo 1001
+                Else
+                    zFormatedKatUmbuchTotal = Format(Val(ZeitEditor.editorKatZeit_11.Text), "0000")
                 End If
         End Select
 

@@ -74,7 +74,7 @@ Public Module Helfer
     ''' <summary>
     ''' Runs schritt; each modal dialog (MsgBox, MessageBox or form) that opens meanwhile gets the
     ''' next of the given answers: a DialogResult closes it with that result, a Sub(f As SomeForm)
-    ''' is run on it (it fills the form in and closes it itself). OK when the answers run out. The
+    ''' is run on it in its own message loop (it fills the form in and closes it itself). OK when the answers run out. The
     ''' newest dialog is served first, after a little more than one tick of the overview's timer.
     ''' Returns the dialogs' captions.
     ''' </summary>
@@ -87,7 +87,7 @@ Public Module Helfer
                                  bedient.Add(f)
                                  titel.Add(f.Text)
                                  Dim a = If(titel.Count <= antwort.Length, antwort(titel.Count - 1), DialogResult.OK)
-                                 If TypeOf a Is DialogResult Then f.DialogResult = a Else CType(a, [Delegate]).DynamicInvoke(f)
+                                 If TypeOf a Is DialogResult Then f.DialogResult = a Else f.BeginInvoke(CType(a, [Delegate]), f)
                              End Sub
         uhr.Start()
         Try
@@ -97,6 +97,15 @@ Public Module Helfer
         End Try
         Return titel
     End Function
+
+    ''' <summary>Lets the program run (its timer ticks, dialogs open) for the given seconds.</summary>
+    Public Sub Warte(sekunden As Double)
+        Dim bis = Now.AddSeconds(sekunden)
+        Do While Now < bis
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
 
     ''' <summary>A user's click on a control, labels included: its Click handlers run.</summary>
     Public Sub Klick(c As Control)

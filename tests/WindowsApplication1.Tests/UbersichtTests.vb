@@ -105,4 +105,105 @@ Public Class UbersichtTests
         Assert.Equal("Kundentermin", tag.Last())
     End Sub
 
+    <Fact>
+    Public Sub Stoppuhr()
+        If Programmlauf(Me) = 0 Then Return
+        Dim u = Eingerichtet()
+        u.ubersichtStartStopButton_1.PerformClick()
+        Assert.False(u.ubersichtEinstellungenButton.Enabled)
+        ' The stopwatch keeps its start as a negative hhmm; moving it back is time passing.
+        iStopStartZeit = Summe(iStopStartZeit, 30)
+        u.ubersichtStartStopButton_2.PerformClick()
+        Assert.Equal("0:30", u.ubersichtKatZeit_1.Text)
+        iStopStartZeit = Summe(iStopStartZeit, 15)
+        u.ubersichtStartStopButton_2.PerformClick()
+        Assert.Equal("0:15", u.ubersichtKatZeit_2.Text)
+        Assert.Equal(0, iStopKindex)
+        u.ubersichtStartStopButton_1.PerformClick()
+        iStopStartZeit = Summe(iStopStartZeit, 10)
+        u.ubersichtStopuhrLoschenButton.PerformClick()
+        Assert.True(u.ubersichtEinstellungenButton.Enabled)
+        Assert.Equal({"0030", "0015"}, TagDatei().Skip(6).Take(2).Select(Function(z) z.Substring(0, 4)))
+    End Sub
+
+    <Fact>
+    Public Sub StoppuhrUeberMitternacht()
+        If Programmlauf(Me) = 0 Then Return
+        Dim u = Eingerichtet(), gestern = Now.Date.AddDays(-1)
+        Antworten(Sub() u.ubersichtEinstellungenButton.PerformClick(),
+                  Sub(e As Einstellungen)
+                      e.einstellungenStartDatumPicker.Value = New Date(gestern.Year, 1, 1)
+                      e.einstellungenSpeichernButton.PerformClick()
+                  End Sub)
+        u.ubersichtTagMinus.PerformClick()
+        ' As left by a stopwatch started on Projekt yesterday at 23:00, when the day was saved.
+        iStopKindex = 1 : iStopLaufindex = 1 : iStopStartZeit = -2300
+        Auswertung.sTagNr = Format(gestern.DayOfYear, "000")
+        Assert.Equal({"Tageswechsel bei laufender Stoppuhr"}, Antworten(Sub() Warte(2)))
+        Assert.StartsWith("0059", TagDatei(gestern)(6))
+        Assert.Equal(Now.Date, u.ubersichtDateTimePicker.Value.Date)
+        Assert.Equal(0, iStopKindex)
+    End Sub
+
+    <Fact>
+    Public Sub StoppuhrNachAbbruch()
+        Select Case Programmlauf(Me, 2)
+            Case 1
+                Dim u = Eingerichtet()
+                u.ubersichtStartStopButton_1.PerformClick()
+                iStopStartZeit = Summe(iStopStartZeit, 45)
+                ' The timer saves the running stopwatch once a minute; then the program is killed.
+                Do Until Config.sStopZeitSpeicher <> ""
+                    Warte(1)
+                Loop
+                Environment.Exit(0)
+            Case 2
+                ' Restarted a minute later.
+                Dim con = Ordner() & "/ZeitSys/Zeiterfassung.con", z = File.ReadAllLines(con)
+                z(2) = ""
+                File.WriteAllLines(con, z)
+                Assert.Equal({"Lizenzierung", "Daten speichern"}, Antworten(AddressOf Starte, DialogResult.OK, DialogResult.Yes))
+                Assert.Equal("0:45", My.Forms.Ubersicht.ubersichtKatZeit_1.Text)
+        End Select
+    End Sub
+
+    <Fact>
+    Public Sub BackupUndEnde()
+        Select Case Programmlauf(Me, 2)
+            Case 1
+                Dim u = Eingerichtet()
+                Assert.Equal({"Neuer Backupordner"}, Antworten(Sub() u.ubersichtBackupButton.PerformClick(), DialogResult.Yes))
+                Dim tage = New Date(Now.Year, 12, 31).DayOfYear
+                Assert.Equal(tage + 2, Directory.GetFiles(Ordner() & "/Daten/Backup/DZeit" & Now.Year).Length)
+                u.ubersichtStartStopButton_1.PerformClick()
+                iStopStartZeit = Summe(iStopStartZeit, 20)
+                Antworten(Sub() u.ubersichtEndeButton.PerformClick())
+                Throw New Exception("Ende hat das Programm nicht beendet")
+            Case 2
+                Antworten(AddressOf Starte)
+                Assert.Equal("0:20", My.Forms.Ubersicht.ubersichtKatZeit_1.Text)
+        End Select
+    End Sub
+
+    <Fact>
+    Public Sub EditorKategorie9()
+        If Programmlauf(Me) = 0 Then Return
+        Dim u = Eingerichtet(), satz As String = Nothing
+        Antworten(Sub() u.ubersichtEinstellungenButton.PerformClick(),
+                  Sub(e As Einstellungen)
+                      e.einstellungenDatenEditor.PerformClick()
+                      e.einstellungenAbbruchButton.PerformClick()
+                  End Sub,
+                  DialogResult.Yes,
+                  Sub(z As ZeitEditor)
+                      Klick(z.editorKatName_9)
+                      z.editorKatZeit_9.Text = "30"
+                      z.editorUKat_0.Text = "30"
+                      Klick(z.editorKatName_1)
+                      satz = DTag.sKatDaten(9)
+                      z.DialogResult = DialogResult.Cancel
+                  End Sub)
+        Assert.StartsWith("003000030", satz)
+    End Sub
+
 End Class
