@@ -35,9 +35,16 @@ Public Module Helfer
         Return 0
     End Function
 
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Sub _exit(code As Integer)
+    End Sub
+
     ''' <summary>The program process: runs one test body, run number args(2).</summary>
     Public Sub Main(args() As String)
         iLauf = CInt(args(2))
+        ' Mono finalizes the forms at exit, and a form's finalizer lays out its owner form, whose
+        ' font may be finalized already (GDI+ InvalidParameter). The run ends before that.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() _exit(Environment.ExitCode)
         Dim t = Type.GetType(args(0))
         Try
             t.GetMethod(args(1)).Invoke(Activator.CreateInstance(t), Nothing)
