@@ -32,6 +32,7 @@ Public Module Helfer
                 Assert.True(pr.ExitCode = 0, name & " Lauf " & i & ": " & ausgabe & fehler.Result)
             End Using
         Next
+        Directory.Delete(ordner, True)
         Return 0
     End Function
 
