@@ -1,0 +1,50 @@
+' Jobs of the settings dialog (Einstellungen): Speichern of every setting, Abbrechen, "Daten löschen".
+Public Class EinstellungenTests
+
+    <Fact>
+    Public Sub SpeichernBleibtNachNeustart()
+        Dim neu = Path.Combine(Path.GetTempPath(), "wa1neu-" & Guid.NewGuid().ToString("N"))
+        Select Case Programmlauf(Me, 2)
+            Case 1
+                Eingerichtet()
+                Dim e = My.Forms.Einstellungen
+                e.Show()
+                ' As a user: a category's sub-categories open once its name is entered and the box entered again.
+                e.einstellungenKatEingabe_1.Focus()
+                e.einstellungenKatEingabe_1.Text = "Projekt"
+                e.einstellungenKatEingabe_2.Focus()
+                e.einstellungenKatEingabe_2.Text = "Schule"
+                e.einstellungenKatEingabe_1.Focus()
+                e.einstellungenUKatEingabe_1.Focus()
+                e.einstellungenUKatEingabe_1.Text = "Planung"
+                e.einstellungenKatEingabe_2.Focus()
+                e.einstellungenCheckKat_2.Checked = False
+                e.einstellungenStdEingabe_1.Text = "8:15"
+                e.einstellungenStartUberzeit.Text = "10:30"
+                e.einstellungenStartDatumPicker.Value = CDate("05.01." & Now.Year)
+                e.einstellungenDatenSpeichern.Text = Ordner() & "/Neu"
+                e.einstellungenBackupSpeichern.Text = Ordner() & "/Sicher"
+                e.einstellungenZoomProzent.Value = 120
+                e.einstellungenKontrastCheckBox.Checked = True
+                e.einstellungenLizenz.Text = "Max Muster-1234567890123456789"
+                Assert.Equal({"Lizenzierung", "Neuer Datenordner", "Daten verschieben", "Daten anderer Jahre verschieben", "Fenstergrösse"},
+                             Antworten(Sub() e.einstellungenSpeichernButton.PerformClick(), DialogResult.OK, DialogResult.Yes, DialogResult.No, DialogResult.No))
+                Assert.Equal("Testphase", My.Forms.Ubersicht.ubersichtLizenzName.Text)
+                My.Forms.Ubersicht.ubersichtEndeButton.PerformClick()
+            Case 2
+                Assert.Equal({"Lizenzierung"}, Antworten(AddressOf Starte))
+                Dim jahr = Ordner() & "/Neu/DZeit" & Now.Year
+                Assert.Equal("0000L", File.ReadAllLines(jahr & "/DTag004.zef")(1))
+                Dim e = My.Forms.Einstellungen
+                e.Show()
+                Assert.Equal({"Projekt", "Schule", "Planung", "8:15", "10:30", Ordner() & "/Neu", Ordner() & "/Sicher", "Max Muster-1234567890123456789"},
+                             {e.einstellungenKatEingabe_1.Text, e.einstellungenKatEingabe_2.Text, CStr(sUnterKategorieNamen(1, 1)), e.einstellungenStdEingabe_1.Text,
+                              e.einstellungenStartUberzeit.Text, e.einstellungenDatenSpeichern.Text, e.einstellungenBackupSpeichern.Text, e.einstellungenLizenz.Text})
+                Assert.Equal({True, False, True}, {e.einstellungenCheckKat_1.Checked, e.einstellungenCheckKat_2.Checked, e.einstellungenKontrastCheckBox.Checked})
+                Assert.Equal(CDate("05.01." & Now.Year), e.einstellungenStartDatumPicker.Value.Date)
+                Assert.Equal(120D, e.einstellungenZoomProzent.Value)
+                Assert.Equal("Testphase", My.Forms.Ubersicht.ubersichtLizenzName.Text)
+        End Select
+    End Sub
+
+End Class
