@@ -241,7 +241,7 @@ Partial Module Prozeduren
             Next i
 
             For j = 1 To 7
-                archiv.WriteLine("")
+                archiv.WriteLine("0000")
             Next j
             archiv.WriteLine(sPassivKonten)
             archiv.WriteLine(sStartDatum)

@@ -47,4 +47,37 @@ Public Class EinstellungenTests
         End Select
     End Sub
 
+    <Fact>
+    Public Sub AbbrechenUndDatenLoeschen()
+        Select Case Programmlauf(Me)
+            Case 1
+                Dim u = Eingerichtet()
+                Dim e = My.Forms.Einstellungen
+                e.Show()
+                e.einstellungenKatEingabe_1.Focus()
+                e.einstellungenKatEingabe_1.Text = "Projekt"
+                e.einstellungenKatEingabe_2.Focus()
+                Assert.Empty(Antworten(Sub() e.einstellungenSpeichernButton.PerformClick()))
+                e = My.Forms.Einstellungen
+                e.Show()
+                e.einstellungenKatEingabe_1.Focus()
+                e.einstellungenKatEingabe_1.Text = "Anders"
+                e.einstellungenKatEingabe_2.Focus()
+                e.einstellungenAbbruchButton.PerformClick()
+                Assert.Equal("Projekt", sKategorieNamen(1))
+                u.ubersichtTagesNotizen.Focus()
+                u.ubersichtTagesNotizen.Text = "Notiz"
+                u.ubersichtTagesNotizenSuchen.Focus()
+                Dim tag = sPfadDaten & "/DTag" & Format(Now.DayOfYear, "000") & ".zef"
+                Assert.Equal("Notiz", File.ReadAllLines(tag)(17))
+                e = My.Forms.Einstellungen
+                e.Show()
+                Assert.Equal({"Löschen der Jahresdaten", "Löschen der Kategoriedaten"},
+                             Antworten(Sub() e.einstellungenDatenNeuButton.PerformClick(), DialogResult.OK, DialogResult.Yes))
+                Assert.Equal("", File.ReadAllLines(tag)(17))
+                Assert.Equal("", File.ReadAllLines(sPfadDaten & "/ZEinstellungen.zef")(0))
+                Assert.Equal("", e.einstellungenKatEingabe_1.Text)
+        End Select
+    End Sub
+
 End Class

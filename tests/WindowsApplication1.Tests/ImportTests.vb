@@ -1,0 +1,26 @@
+' Job "Daten holen" (Import): another DZeit<year> folder replaces the year's data.
+Public Class ImportTests
+
+    <Fact>
+    Public Sub DatenAusBackupHolen()
+        Select Case Programmlauf(Me)
+            Case 1
+                Dim u = Eingerichtet()
+                Antworten(Sub() u.ubersichtBackupButton.PerformClick(), DialogResult.Yes)
+                u.ubersichtTagesNotizen.Focus()
+                u.ubersichtTagesNotizen.Text = "Nach dem Backup"
+                u.ubersichtTagesNotizenSuchen.Focus()
+                Dim i = My.Forms.Import
+                i.Show()
+                Assert.Equal(Config.sBackupDir & "\DZeit" & Now.Year, i.importDatenPfadEingabe.Text)
+                i.importDatenPfadEingabe.Text = Ordner() & "/Daten/Zeiterfassung"
+                Assert.Equal({"Falscher Dateiordner"}, Antworten(Sub() i.importierenOK.PerformClick()))
+                i.importDatenPfadEingabe.Text = Ordner() & "/Daten/Backup/DZeit" & Now.Year
+                Assert.Empty(Antworten(Sub() i.importierenOK.PerformClick()))
+                Assert.False(i.Visible)
+                Assert.Equal("", u.ubersichtTagesNotizen.Text)
+                Assert.Equal("", File.ReadAllLines(sPfadDaten & "/DTag" & Format(Now.DayOfYear, "000") & ".zef")(17))
+        End Select
+    End Sub
+
+End Class
