@@ -15,7 +15,7 @@ Public Class Import
                 Exit Sub
             End If
 
-            If FolderBrowserDialog1.SelectedPath = Config.sDatenDir + "\DZeit" + sJahrNow Then
+            If FolderBrowserDialog1.SelectedPath.Replace("\", "/") = (Config.sDatenDir + "\DZeit" + sJahrNow).Replace("\", "/") Then
                 MessageBox.Show("Quell- und Zielordner sind identisch - übertragen unmöglich!", "Falscher Dateiordner")
                 FolderBrowserDialog1.SelectedPath = sImportPfad
                 Exit Sub

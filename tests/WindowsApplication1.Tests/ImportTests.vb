@@ -13,6 +13,10 @@ Public Class ImportTests
                 Dim i = My.Forms.Import
                 i.Show()
                 Assert.Equal(Config.sBackupDir & "\DZeit" & Now.Year, i.importDatenPfadEingabe.Text)
+                ' The program's own data folder, picked with "Durchsuchen", is refused.
+                i.FolderBrowserDialog1.SelectedPath = Ordner() & "/Daten/Zeiterfassung/DZeit" & Now.Year
+                Assert.Contains("Falscher Dateiordner", Antworten(Sub() i.importDurchsuchen.PerformClick()))
+                Assert.Equal(Config.sBackupDir & "\DZeit" & Now.Year, i.importDatenPfadEingabe.Text)
                 i.importDatenPfadEingabe.Text = Ordner() & "/Daten/Zeiterfassung"
                 Assert.Equal({"Falscher Dateiordner"}, Antworten(Sub() i.importierenOK.PerformClick()))
                 i.importDatenPfadEingabe.Text = Ordner() & "/Daten/Backup/DZeit" & Now.Year
