@@ -297,9 +297,7 @@ Partial Module Prozeduren
                 Exit Sub
             End If
 
-            ' For a gap at slot 1, only names, flags and subcategory names move; day records are
-            ' shifted only when i is above 1.
-            If i > 1 Then
+            If i > 0 Then
 
                 ' Kategorieinhalte verschieben
                 For n = 1 To iMaxTage

@@ -80,4 +80,35 @@ Public Class EinstellungenTests
         End Select
     End Sub
 
+    <Fact>
+    Public Sub KategorieLoeschenGibtZeitAnNichtZugeordnet()
+        Select Case Programmlauf(Me)
+            Case 1
+                Dim u = Eingerichtet()
+                Dim e = My.Forms.Einstellungen
+                e.Show()
+                e.einstellungenKatEingabe_1.Focus()
+                e.einstellungenKatEingabe_1.Text = "Projekt"
+                e.einstellungenKatEingabe_2.Focus()
+                e.einstellungenKatEingabe_2.Text = "Schule"
+                e.einstellungenKatEingabe_1.Focus()
+                Antworten(Sub() e.einstellungenSpeichernButton.PerformClick())
+                Dim klick = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                For Each k In {(u.ubersichtKatName_1, "1:00"), (u.ubersichtKatName_2, "2:00")}
+                    klick.Invoke(k.Item1, {EventArgs.Empty})
+                    u.ubersichtEingabeZeit.Text = k.Item2
+                    u.ubersichtEingabePlusButton.PerformClick()
+                Next
+                e = My.Forms.Einstellungen
+                e.Show()
+                e.einstellungenKatEingabe_1.Focus()
+                e.einstellungenKatEingabe_1.Text = ""
+                e.einstellungenKatEingabe_2.Focus()
+                Assert.Equal({"Kategorienamen gelöscht"}, Antworten(Sub() e.einstellungenSpeichernButton.PerformClick()))
+                Assert.Equal({"Schule", ""}, {sKategorieNamen(1), sKategorieNamen(2)})
+                Dim zeilen = File.ReadAllLines(sPfadDaten & "/DTag" & Format(Now.DayOfYear, "000") & ".zef")
+                Assert.Equal({"0100", "0200", "0000"}, zeilen.Skip(5).Take(3).Select(Function(z) z.Substring(0, 4)))
+        End Select
+    End Sub
+
 End Class
