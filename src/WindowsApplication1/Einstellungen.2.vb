@@ -51,7 +51,7 @@ Partial Public Class Einstellungen
     sStartDatum = Format(einstellungenStartDatumPicker.Value, "dd.MM.yyyy")
     sStartUberzeit = Format(AnzeigeVal(einstellungenStartUberzeit.Text), "00000")
 
-    If Config.sDatenDir <> einstellungenDatenSpeichern.Text Then
+    If Config.sDatenDir.Replace("\", "/") <> einstellungenDatenSpeichern.Text.Replace("\", "/") Then
       iReturn = MessageBox.Show("Sollen die Daten in den neuen Datenordner verschoben werden?", "Neuer Datenordner", MessageBoxButtons.YesNo)
       Select Case iReturn
         Case DialogResult.No
@@ -126,7 +126,7 @@ Partial Public Class Einstellungen
     End If
     ' Only the backup folder for sJahr is moved, and only if it exists. The new backup path is
     ' stored either way.
-    If Config.sBackupDir <> einstellungenBackupSpeichern.Text Then
+    If Config.sBackupDir.Replace("\", "/") <> einstellungenBackupSpeichern.Text.Replace("\", "/") Then
       If My.Computer.FileSystem.DirectoryExists(Config.sBackupDir & "\DZeit" & sJahr) Then
         Dim result As DialogResult = MessageBox.Show("Sollen die Backupdaten in den neuen Ordner verschoben werden? Nach Bestätigung bitte warten bis der Vorgang abgeschlossen ist.", _
         "Neuer Backupordner", MessageBoxButtons.YesNo)

@@ -111,4 +111,22 @@ Public Class EinstellungenTests
         End Select
     End Sub
 
+    <Fact>
+    Public Sub GleicheOrdnerGewaehlt()
+        Select Case Programmlauf(Me)
+            Case 1
+                Dim u = Eingerichtet()
+                Antworten(Sub() u.ubersichtBackupButton.PerformClick(), DialogResult.Yes)
+                Dim e = My.Forms.Einstellungen
+                e.Show()
+                ' "Durchsuchen" picks the folders already set: nothing is to be moved.
+                e.FolderBrowserDialog1.SelectedPath = Ordner() & "/Daten/Zeiterfassung"
+                Antworten(Sub() e.einstellungenPfadDatenButton.PerformClick())
+                e.FolderBrowserDialog1.SelectedPath = Ordner() & "/Daten/Backup"
+                Antworten(Sub() e.einstellungenPfadBackupButton.PerformClick())
+                Assert.Equal(Ordner() & "/Daten/Backup", e.einstellungenBackupSpeichern.Text)
+                Assert.Empty(Antworten(Sub() e.einstellungenSpeichernButton.PerformClick()))
+        End Select
+    End Sub
+
 End Class
