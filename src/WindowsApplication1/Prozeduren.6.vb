@@ -217,9 +217,9 @@ Partial Module Prozeduren
       ' The dd.MM.yyyy string is converted to a Date using the current culture settings.
       aktDat = DTag.sDatum
       sTagesSoll = sTagSollZeit(aktDat.DayOfWeek)
-      ' Pads a bare "0" to four digits, so the target is always four digits followed by one flag
-      ' letter.
-      If sTagesSoll = "0" Then sTagesSoll = "0000"
+      ' Pads a bare "0" or an unset target to four digits, so the target is always four digits
+      ' followed by one flag letter.
+      If Val(sTagesSoll) = 0 Then sTagesSoll = "0000"
 
       ' Days before the start date are flagged "L", and days from the start date on are flagged
       ' "V". Val stops at the letter, so Val("0800V") is 800.

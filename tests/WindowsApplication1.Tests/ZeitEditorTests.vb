@@ -13,6 +13,7 @@ Public Class ZeitEditorTests
                 Dim tag = sPfadDaten & "/DTag" & Format(Now.DayOfYear, "000") & ".zef", vorher = File.ReadAllText(tag)
                 Dim z = My.Forms.ZeitEditor
                 z.Show()
+                Assert.Matches("^0000[VS]$", z.editorTagesSollzeit.Text)
                 z.editorKatZeit_0.Text = "0100"
                 ' Sub-categories don't add up to the category, then the categories not to the day total.
                 Assert.Equal({"Falsche Eingabe"}, Antworten(Sub() z.editorSchliessenButton.PerformClick()))
