@@ -10,8 +10,12 @@ Public Class JahrUbersichtTests
                 Dim e = My.Forms.Einstellungen
                 e.Show()
                 e.einstellungenStartDatumPicker.Value = CDate("01.01." & Now.Year)
+                For Each b In {e.einstellungenStdEingabe_1, e.einstellungenStdEingabe_2, e.einstellungenStdEingabe_3, e.einstellungenStdEingabe_4, e.einstellungenStdEingabe_5, e.einstellungenStdEingabe_6, e.einstellungenStdEingabe_7}
+                    b.Text = "1:00"
+                Next
                 Antworten(Sub() e.einstellungenSpeichernButton.PerformClick())
                 u.ubersichtDateTimePicker.Value = CDate("12.05." & Now.Year)
+                Dim vorher = AnzeigeVal(u.ubersichtUberzeitJahr.Text)
                 Assert.Equal({"Jahresübersicht " & Now.Year}, Antworten(Sub() u.ubersichtFreieTageButton.PerformClick()))
                 Dim j = My.Forms.JahrUbersicht
                 j.Show()
@@ -27,7 +31,7 @@ Public Class JahrUbersichtTests
                 Assert.Equal({"12   Ferien", "13   "}, {zelle(12), zelle(13)}.Select(Function(t) t.TrimStart("S"c)))
                 Dim datei = Function(tag As String) File.ReadAllLines(sPfadDaten & "/DTag" & Format(CDate(tag & Now.Year).DayOfYear, "000") & ".zef").Skip(1).Take(2)
                 Assert.Equal({"0000S", "Ferien"}, datei("12.05."))
-                Assert.Equal({"0000V", ""}, datei("13.05."))
+                Assert.Equal({"0100V", ""}, datei("13.05."))
                 j.jahrubersichtRechts.PerformClick()
                 Assert.Equal("Juni", j.jahrubersichtData100.Text)
                 j.jahrubersichtLinks.PerformClick()
@@ -36,6 +40,8 @@ Public Class JahrUbersichtTests
                 j.jahrubersichtSpeichernButton.PerformClick()
                 Assert.False(j.Visible)
                 Assert.Equal("Ferien", u.ubersichtFreieTage.Text)
+                ' Two free days up to 12.05 no longer count their target of 1:00 against the overtime.
+                Assert.Equal(Summe(vorher, 200), AnzeigeVal(u.ubersichtUberzeitJahr.Text))
         End Select
     End Sub
 
