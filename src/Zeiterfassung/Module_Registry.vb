@@ -67,7 +67,7 @@ Module Module_Registry
                 RegKey.SetValue(Name, Wert)
                 RegKey.Close()
             Case "HKCU"
-                RegKey = Registry.CurrentUser.OpenSubKey(Pfad & "\", True)
+                RegKey = Registry.CurrentUser.CreateSubKey(Pfad & "\")
                 RegKey.SetValue(Name, Wert)
                 RegKey.Close()
             Case Else
