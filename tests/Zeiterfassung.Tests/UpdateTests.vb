@@ -103,7 +103,9 @@ Public Class UpdateTests
         psi.EnvironmentVariables("http_proxy") = "http://127.0.0.1:" & port
         psi.EnvironmentVariables.Remove("no_proxy")
         Using kind = Process.Start(psi)
-            Assert.True(kind.WaitForExit(60000), "Der Start endet nach dem Aufruf des Updaters nicht")
+            Dim beendet = kind.WaitForExit(60000)
+            If Not beendet Then kind.Kill()
+            Assert.True(beendet, "Der Start endet nicht nach dem Aufruf des Updaters")
         End Using
         Dim app = Path.Combine(tmp, "Arbeitszeiterfassung")
         Assert.Equal(neuesProgramm, File.ReadAllBytes(Path.Combine(app, "Zeiterfassung.ex")))
