@@ -76,8 +76,9 @@ Public Class UpdateTests
         ServerStarten(Version())
         Neu()
         Starten()
-        Assert.Equal("Version im Web " & CInt(Version().Split("."c)(0)) & "." & CInt(Version().Split("."c)(1)) & "." & CInt(Version().Split("."c)(2)), Hole(Function() Formulare.Form_Splash.VersionWeb.Text))
-        Assert.Equal({"Wartung am Samstag", "Neu: Monatsansicht"}, UI.Meldungen)
+        Dim v = GetType(Form_Splash).Assembly.GetName().Version
+        Assert.Equal(String.Format("Version im Web {0}.{1}.{2}", v.Major, v.Minor, v.Build), Hole(Function() Formulare.Form_Splash.VersionWeb.Text))
+        Assert.Equal({"Wartung am Samstag", "Neu: Monatsansicht"}, UI.Meldungen)      ' no update question
         Assert.Equal("7", Registry_Wert_lesen("HKCU", "Software\azcounter", "emsg1"))
         Neu()
         Starten()
