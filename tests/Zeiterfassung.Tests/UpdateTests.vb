@@ -95,7 +95,6 @@ Public Class UpdateTests
         For Each d In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
             File.Copy(d, Path.Combine(prg, Path.GetFileName(d)))
         Next
-        File.WriteAllText(Path.Combine(prg, "Zeiterfassung.exe"), "alte Programmdatei")
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(prg, "Zeiterfassung.Tests.exe") & """") With {.UseShellExecute = False}
         For Each v In {"HOME", "XDG_CONFIG_HOME"}
             psi.EnvironmentVariables(v) = tmp
