@@ -50,23 +50,7 @@ namespace Zeiterfassung.ViewModels
 
         public Zeitbuchung Speichern()
         {
-            var handyIMEI = UtilityService.StringToHex(DependencyService.Get<ISettingsService>().GetSettings().Handy.IMEI);
-            var buchung = new Zeitbuchung
-            {
-                PersNr = UtilityService.StringToHex(DeviceUserInfoViewModel.DeviceUserInfo.PersonalNumber.ToString()),
-                DateEntered = DateTime.Now.Date.ToString("yyyyMMdd"),
-                BookingTime = $"{DateTime.Now.Ticks}",
-                BookingDate = DateTime.Now.Date,
-                Zeit = DateTime.Now,
-                Status = (int)CommonConstants.ProjectStatus.Auftrag,
-                Terminal = handyIMEI,
-                HandyImei = handyIMEI,
-                ProjectId = Projekt?.Id ?? 0,
-                OrderNumber = Auftrag?.AuftragNr,
-                ActivityId = AuftragPositionen?.Id ?? 0,
-                Memo = string.Empty
-            };
-            return new BuchungService(new ZeiterfassungDb()).SaveBuchung(buchung);
+            return BuchungssatzSummaryViewModel.SaveBuchung(Projekt?.Id ?? 0, Auftrag?.AuftragNr, AuftragPositionen?.Id ?? 0);
         }
     }
 }
