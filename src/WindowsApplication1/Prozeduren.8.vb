@@ -8,6 +8,9 @@ Partial Module Prozeduren
 
         'Datum kontrolle Datum gleich zeitUhr ist
         If Format(dDatum, ("dd.MM.yyyy")) <> Format(Now(), ("dd.MM.yyyy")) Then
+            ' The pressed button is forgotten: a running stopwatch stays as it was.
+            iStopKindex = iStopLaufindex
+            Ubersicht.ubersichtEinstellungenButton.Enabled = (iStopLaufindex = 0)
             x = MessageBox.Show("Die Stoppuhr kann nur im aktuellen Datum angewendet werden! Auf «Heute» wechseln?", "Verwendung der Stoppuhr", MessageBoxButtons.YesNo)
             Select Case x
                 Case DialogResult.No
@@ -330,9 +333,10 @@ Partial Module Prozeduren
             'auswertung tote setzen falsch
             For iTeller = iTag To iMaxTage Step 1
                 ' The cumulative fields 1 and 3 of every day from iTag to iMaxTage include today,
-                ' so all of them get Wert added.
+                ' so all of them get Wert added. A target change (iKIndex 0) is no worked time
+                ' and moves the overtime fields only.
                 iSummeSoll = Val(Left(Auswertung.sTagDaten(iTeller), 6))
-                iSummeSoll = Summe(iSummeSoll, Wert)
+                If iKIndex <> 0 Then iSummeSoll = Summe(iSummeSoll, Wert)
                 iSummeUber = Val(Mid(Auswertung.sTagDaten(iTeller), 13, 7))
                 iSummeUber = Summe(iSummeUber, Wert)
 

@@ -106,6 +106,18 @@ Public Class UbersichtTests
     End Sub
 
     <Fact>
+    Public Sub SollzeitAendertNurDieUeberzeit()
+        If Programmlauf(Me) = 0 Then Return
+        Dim u = Eingerichtet()
+        Klick(u.ubersichtKatName_1)
+        u.ubersichtEingabeZeit.Text = "3:00"
+        u.ubersichtEingabePlusButton.PerformClick()
+        Tippe(u.ubersichtSollZeit, "7:30")
+        Assert.Equal("-4:30", u.ubersichtUberzeitJahr.Text)
+        Assert.Equal("3:00", u.ubersichtTotalJahr.Text)
+    End Sub
+
+    <Fact>
     Public Sub Stoppuhr()
         If Programmlauf(Me) = 0 Then Return
         Dim u = Eingerichtet()
@@ -124,6 +136,23 @@ Public Class UbersichtTests
         u.ubersichtStopuhrLoschenButton.PerformClick()
         Assert.True(u.ubersichtEinstellungenButton.Enabled)
         Assert.Equal({"0030", "0015"}, TagDatei().Skip(6).Take(2).Select(Function(z) z.Substring(0, 4)))
+    End Sub
+
+    <Fact>
+    Public Sub StoppuhrAnEinemAnderenTag()
+        If Programmlauf(Me) = 0 Then Return
+        Dim u = Eingerichtet()
+        u.ubersichtTagPlus.PerformClick()
+        Assert.Equal({"Verwendung der Stoppuhr"}, Antworten(Sub() u.ubersichtStartStopButton_1.PerformClick(), DialogResult.No))
+        Assert.Equal(0, iStopKindex)
+        Assert.True(u.ubersichtEinstellungenButton.Enabled)
+        ' A running stopwatch keeps running.
+        u.ubersichtHeuteButton.PerformClick()
+        u.ubersichtStartStopButton_1.PerformClick()
+        u.ubersichtTagPlus.PerformClick()
+        Antworten(Sub() u.ubersichtStartStopButton_2.PerformClick(), DialogResult.Yes)
+        Assert.Equal(1, iStopKindex)
+        Assert.False(u.ubersichtEinstellungenButton.Enabled)
     End Sub
 
     <Fact>
