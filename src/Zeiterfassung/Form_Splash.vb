@@ -13,7 +13,7 @@ Public Class Form_Splash
         End If
 
         'Dokumentformat bearbeiten. Beachten Sie die Informationen, die Sie auf der Seite mit den Anwendungseigenschaften des Projekts bereitstellen.
-        Version.Text = System.String.Format(Version.Text, My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build)
+        Version.Text = System.String.Format(Version.Text, My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Revision)
 
         Copyright.Text = My.Application.Info.Copyright
 
@@ -35,7 +35,7 @@ Public Class Form_Splash
         Dim pvw As String                   ' Version vom Web
         Dim pvl As String ' Version lokal
 
-        pvl = String.Format("{0:000}.{1:000}.{2:000}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build)
+        pvl = String.Format("{0:000}.{1:000}.{2:000}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Revision)
         ' vorher Formularinhalt ausgeben
         Me.Show()
         Application.DoEvents()

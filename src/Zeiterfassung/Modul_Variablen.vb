@@ -17,7 +17,7 @@ Module Modul_Variablen
     Public prgHdSerial As String = ""                                       ' Lizenzdaten
 
     Public datenbankVersion As Integer = 2
-    Public programVersion As String = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build
+    Public programVersion As String = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision
     '' Kopfdaten 
     Structure dbKopf
         Dim Benutzername As String                  ' name of user

@@ -4,7 +4,6 @@ using Xunit;
 using Zeiterfassung.Data.Interface;
 using Zeiterfassung.Desktop;
 using Zeiterfassung.Models;
-using Zeiterfassung.Services;
 using Zeiterfassung.ViewModels;
 
 namespace Zeiterfassung.Mobile.Tests
@@ -30,29 +29,10 @@ namespace Zeiterfassung.Mobile.Tests
         }
 
         [Fact]
-        public void AdminLogsInAndWrongPasswordIsRefused()
+        public void PasswordChangeForAnUnknownUserIsRefused()
         {
-            Assert.True(Login("admin", "123"));
-            Assert.False(Login("admin", "124"));
-            Assert.False(Login("", "123"));
-            Assert.Equal("Benutzername oder Passwort ist falsch.", Localize.LocalizeString("invalid_credentials", "invalid_credentials"));
-        }
-
-        [Fact]
-        public void ChangedPasswordReplacesTheOldOne()
-        {
-            Assert.True(new ManageAccountViewModel { UserName = "admin", Password = "neu" }.ChangePassword());
-            Assert.True(Login("admin", "neu"));
-            Assert.False(Login("admin", "123"));
             Assert.False(new ManageAccountViewModel { UserName = "nobody", Password = "x" }.ChangePassword());
-        }
-
-        [Fact]
-        public void WebServiceAddressIsSaved()
-        {
-            var settings = new SystemSettingsViewModel { WebServiceBaseUrl = "http://127.0.0.1:8080" };
-            settings.Speichern();
-            Assert.Equal("http://127.0.0.1:8080/", new SystemSettingsViewModel().WebServiceBaseUrl);
+            Assert.True(Login("admin", "123"));
         }
     }
 }

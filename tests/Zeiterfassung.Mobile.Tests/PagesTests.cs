@@ -170,7 +170,7 @@ namespace Zeiterfassung.Mobile.Tests
             Assert.IsType<SystemUserView>(screen.Top);
             Assert.Equal(new[] { Localize.LocalizeString("invalid_credentials", "invalid_credentials") }, screen.Messages);
 
-            Do(screen, "type EntryPassword 123", "tap LabelOK", "type EntryWebServiceBaseUrl http://127.0.0.1:8080/", "tap LabelSpeichern");
+            Do(screen, "type EntryPassword 123", "tap LabelOK", "type EntryWebServiceBaseUrl http://127.0.0.1:8080", "tap LabelSpeichern");
             Assert.IsType<SystemSettingsMenuView>(screen.Top);
             Assert.Equal("http://127.0.0.1:8080/", Db.GetSystemSettings().WebServiceBaseUrl);
 

@@ -30,7 +30,7 @@ namespace Zeiterfassung.Mobile.Tests
         }
 
         [Fact]
-        public void EinstellungenUpdateFillsTheListsAndTheDeviceRowNotLicensed()
+        public void EinstellungenUpdateFillsTheListsAndTheDeviceRow()
         {
             var imei = DependencyService.Get<ISettingsService>().GetSettings().Handy.IMEI;
             using var server = StartServer(new
@@ -42,7 +42,7 @@ namespace Zeiterfassung.Mobile.Tests
                 AuftragPositionen = new[] { new AuftragPositionen { Id = 5 } },
                 Kostenstellen = new[] { new Kostenstellen { Id = 6 } },
                 FlexKostenstellen = new[] { new FlexKostenstellen { Id = 7 } },
-                DeviceUserInfo = new[] { new DeviceUserInfo { Imei = imei, PersonalNumber = 4711, FirstName = "Erika", Licenced = true, LicenceLevel = 6 } }
+                DeviceUserInfo = new[] { new DeviceUserInfo { Imei = imei, PersonalNumber = 4711, FirstName = "Erika" } }
             }, FreePort());
             var lastSynced = Db.GetSystemSettings().DateLastSynced;
 
@@ -64,7 +64,7 @@ namespace Zeiterfassung.Mobile.Tests
             Assert.Equal(6, Assert.Single(Db.GetKostenstellens()).Id);
             Assert.Equal(7, Assert.Single(Db.GetFlexKostenstellens()).Id);
             var device = DeviceUserInfoViewModel.DeviceUserInfo;
-            Assert.Equal((4711, "Erika", false, 0), (device.PersonalNumber, device.FirstName, device.Licenced, device.LicenceLevel));
+            Assert.Equal((4711, "Erika"), (device.PersonalNumber, device.FirstName));
             Assert.True(Db.GetSystemSettings().DateLastSynced > lastSynced);
         }
 

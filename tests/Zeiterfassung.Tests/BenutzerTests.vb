@@ -124,9 +124,9 @@ Public Class BenutzerTests
         Neu()
         Dim montag = Today.AddDays(-((Today.DayOfWeek + 6) Mod 7) - 7)
         Dim datei = MitBenutzer(montag, sonntag:=120)
-        Assert.Equal(120L, Wert(datei, "select tagesSoll from Saldo where Flags = 1 and Datum = " & DateTimeToUnix(montag.AddDays(6))))
-        Assert.Equal(480L, Wert(datei, "select tagesSoll from Saldo where Flags = 1 and Datum = " & DateTimeToUnix(montag)))
-        Assert.Equal(0L, Wert(datei, "select tagesSoll from Saldo where Flags = 1 and Datum = " & DateTimeToUnix(montag.AddDays(5))))
+        Assert.Equal(120L, Wert(datei, "select tagesSoll from Saldo where Flags = 1 and Datum = @datum", DateTimeToUnix(montag.AddDays(6))))
+        Assert.Equal(480L, Wert(datei, "select tagesSoll from Saldo where Flags = 1 and Datum = @datum", DateTimeToUnix(montag)))
+        Assert.Equal(0L, Wert(datei, "select tagesSoll from Saldo where Flags = 1 and Datum = @datum", DateTimeToUnix(montag.AddDays(5))))
     End Sub
 
     <Fact>

@@ -57,12 +57,13 @@ Public Module Programm
         Return datei
     End Function
 
-    ''' <summary>One value from the user's database.</summary>
-    Public Function Wert(datei As String, sql As String) As Object
+    ''' <summary>One value from the user's database; datum is bound as @datum.</summary>
+    Public Function Wert(datei As String, sql As String, Optional datum As Object = Nothing) As Object
         Using conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & datei & ";")
             conn.Open()
             Using cmd = conn.CreateCommand()
                 cmd.CommandText = sql
+                If datum IsNot Nothing Then cmd.Parameters.AddWithValue("@datum", datum)
                 Return cmd.ExecuteScalar()
             End Using
         End Using

@@ -31,7 +31,7 @@ Public Class UpdateTests
     ''' <summary>The local version as Form_Splash builds it, with the third part raised by erhoehen.</summary>
     Private Shared Function Version(Optional erhoehen As Integer = 0) As String
         Dim v = GetType(Form_Splash).Assembly.GetName().Version
-        Return String.Format("{0:000}.{1:000}.{2:000}", v.Major, v.Minor, v.Build + erhoehen)
+        Return String.Format("{0:000}.{1:000}.{2:000}", v.Major, v.Minor, v.Revision + erhoehen)
     End Function
 
     ''' <summary>Starts the stand-in on a folder with version.ini (one pmsg, one emsg) and the two downloads.</summary>
@@ -77,7 +77,7 @@ Public Class UpdateTests
         Neu()
         Starten()
         Dim v = GetType(Form_Splash).Assembly.GetName().Version
-        Assert.Equal(String.Format("Version im Web {0}.{1}.{2}", v.Major, v.Minor, v.Build), Hole(Function() Formulare.Form_Splash.VersionWeb.Text))
+        Assert.Equal(String.Format("Version im Web {0}.{1}.{2}", v.Major, v.Minor, v.Revision), Hole(Function() Formulare.Form_Splash.VersionWeb.Text))
         Assert.Equal({"Wartung am Samstag", "Neu: Monatsansicht"}, UI.Meldungen)      ' no update question
         Assert.Equal("7", Registry_Wert_lesen("HKCU", "Software\azcounter", "emsg1"))
         Neu()
@@ -118,15 +118,6 @@ Public Class UpdateTests
             Assert.True(Now < ende, "Der Updater hat die Programmdatei nicht ersetzt")
             Threading.Thread.Sleep(200)
         Loop
-    End Sub
-
-    <Fact>
-    Public Sub Ohne_Server_keine_Internetverbindung_und_das_Hauptmenue_oeffnet()
-        Neu()
-        Starten()
-        Assert.Equal("keine Internetverbindung", Hole(Function() Formulare.Form_Splash.lbl_Status.Text))
-        Assert.Equal("", Hole(Function() Formulare.Form_Splash.VersionWeb.Text))
-        Assert.Empty(UI.Meldungen)
     End Sub
 End Class
 

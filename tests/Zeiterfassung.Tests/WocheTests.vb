@@ -43,8 +43,8 @@ Public Class WocheTests
         Assert.Equal({"07:00", "12:00", "", "", "12:30", "17:00"}, Hole(Function() Enumerable.Range(1, 6).Select(Function(s) Zeit(3, s).Text).ToArray()))
         ' 9:30 brutto is over 9 h: the long pause of 45 min; Soll 8 h
         Assert.Equal("09:30 00:45 08:45 08:00 00:45", Hole(Function() Ergebnis(3)))
-        Assert.Equal(2L, Wert(datei, "select count(*) from Tag where Datum = " & Unix(start)))
-        Assert.Equal(45L, Wert(datei, "select tagesSaldo from Saldo where Flags = 1 and Datum = " & Unix(start)))
+        Assert.Equal(2L, Wert(datei, "select count(*) from Tag where Datum = @datum", Unix(start)))
+        Assert.Equal(45L, Wert(datei, "select tagesSaldo from Saldo where Flags = 1 and Datum = @datum", Unix(start)))
         ' the week saldo: Wednesday +45, Thursday and Friday -8 h each
         Assert.Equal("-15:15", Hole(Function() CType(Feld(f.Form_Hauptmenue, "SaldoFeldWoche"), Label).Text))
     End Sub
@@ -90,9 +90,8 @@ Public Class WocheTests
 
     <Fact>
     Public Sub Woche_vor_und_zurueck_sperrt_Tage_vor_dem_Start_und_nach_heute()
-        Dim kw = Hole(Function() f.Form_Hauptmenue.txt_Kalenderwoche.Text)
-        Assert.Equal(CStr(WeekNr(start)), kw)
-        Assert.Equal(start.AddDays(-2), CDate(Hole(Function() CType(Feld(f.Form_Hauptmenue, "DatumFeld"), Label())(1).Text)))
+        Dim montag = Function() CDate(Hole(Function() CType(Feld(f.Form_Hauptmenue, "DatumFeld"), Label())(1).Text))
+        Assert.Equal(start.AddDays(-2), montag())
         Assert.False(Hole(Function() Zeit(2, 1).Enabled))
         Assert.True(Hole(Function() Zeit(3, 1).Enabled))
         UI.Run(Sub() Eingabe(3, "08:00", "16:00"))
@@ -100,7 +99,7 @@ Public Class WocheTests
                    f.Form_Hauptmenue.cmd_wocheVor.PerformClick()
                    f.Form_Hauptmenue.cmd_wocheVor.PerformClick()
                End Sub)
-        Assert.Equal(CStr(WeekNr(Today)), Hole(Function() f.Form_Hauptmenue.txt_Kalenderwoche.Text))
+        Assert.Equal(Today.AddDays(-((Today.DayOfWeek + 6) Mod 7)), montag())
         Dim heute = (Today.DayOfWeek + 6) Mod 7 + 1
         Assert.True(Hole(Function() Zeit(heute, 1).Enabled))
         If heute < 7 Then Assert.False(Hole(Function() Zeit(heute + 1, 1).Enabled))
@@ -111,6 +110,9 @@ Public Class WocheTests
                End Sub)
         Assert.Equal("08:00", Hole(Function() Zeit(3, 1).Text))
         Assert.Equal("08:00 00:30 07:30 08:00 -00:30", Hole(Function() Ergebnis(3)))
+        ' Friday 1 January 2027 lies in calendar week 53 of 2026.
+        UI.Run(Sub() f.Form_Hauptmenue.setWoche(New Date(2027, 1, 1)))
+        Assert.Equal("53", Hole(Function() f.Form_Hauptmenue.txt_Kalenderwoche.Text))
     End Sub
 
     <Fact>
@@ -123,10 +125,10 @@ Public Class WocheTests
                    kommentar(4).Text = "Ostsee"
                    Aufruf(kommentar(4), "OnLostFocus", EventArgs.Empty)
                End Sub)
-        Assert.Equal(2L, Wert(datei, "select Flags from Saldo where Flags between 1 and 9 and Datum = " & Unix(start.AddDays(1))))
-        Assert.Equal(0L, Wert(datei, "select tagesSaldo from Saldo where Flags between 1 and 9 and Datum = " & Unix(start.AddDays(1))))
-        Assert.Equal("Ostsee", Wert(datei, "select Comment from Saldo where Flags between 1 and 9 and Datum = " & Unix(start.AddDays(1))))
-        Assert.Equal(-480L, Wert(datei, "select tagesSaldo from Saldo where Flags = 3 and Datum = " & Unix(start.AddDays(2))))
+        Assert.Equal(2L, Wert(datei, "select Flags from Saldo where Flags between 1 and 9 and Datum = @datum", Unix(start.AddDays(1))))
+        Assert.Equal(0L, Wert(datei, "select tagesSaldo from Saldo where Flags between 1 and 9 and Datum = @datum", Unix(start.AddDays(1))))
+        Assert.Equal("Ostsee", Wert(datei, "select Comment from Saldo where Flags between 1 and 9 and Datum = @datum", Unix(start.AddDays(1))))
+        Assert.Equal(-480L, Wert(datei, "select tagesSaldo from Saldo where Flags = 3 and Datum = @datum", Unix(start.AddDays(2))))
         Assert.Equal("-16:00", Hole(Function() CType(Feld(f.Form_Hauptmenue, "SaldoFeldWoche"), Label).Text))
     End Sub
 

@@ -35,8 +35,7 @@ namespace Zeiterfassung.Views
             // handled, not only this page's.
             MessagingCenter.Subscribe<ZeitBuchungViewModel>(this, "RefreshBuchungs", sender =>
             {
-                // Assumes a source is already set; if WebViewBuchungs.Source is still null when
-                // the first refresh message arrives, this line throws.
+                // The first source is the one the page's XAML sets.
                 WebViewBuchungs.Source.BindingContext = sender;
                 // A new HtmlWebViewSource is assigned instead of changing Html on the old one, so
                 // the WebView reloads the page.
