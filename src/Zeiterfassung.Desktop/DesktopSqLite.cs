@@ -13,7 +13,7 @@ namespace Zeiterfassung.Desktop
         private readonly string _path;
         private SQLiteConnection _connection;
 
-        public DesktopSqLite() : this(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData, Environment.SpecialFolderOption.Create), "Zeiterfassung", "Zeiterfassung.db3"))
+        public DesktopSqLite() : this(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Zeiterfassung", "Zeiterfassung.db3"))
         {
         }
 

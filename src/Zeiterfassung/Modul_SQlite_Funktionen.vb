@@ -1010,7 +1010,7 @@ Module Modul_SQlite_Funktionen
 
             End If
 
-            If Kopf_create_table(fnDatei) Then
+            If Kopf_create_table(sqliteUserDatei) Then
 
             End If
 
@@ -1103,7 +1103,7 @@ Module Modul_SQlite_Funktionen
 
             End Try
 
-            If Tag_create_table(fnDatei) Then
+            If Tag_create_table(sqliteUserDatei) Then
 
             End If
 

@@ -2,7 +2,6 @@
 // here. Listens on 127.0.0.1 at the port given at start; serves the master-data lists and the
 // device rows of the data file read at start, keeps posted bookings in memory and answers them
 // per person and day. As the device-licence source it always answers "not licensed".
-using System;
 using System.Collections.Generic;
 using System.IO;
 using System.Linq;

@@ -85,8 +85,6 @@ namespace XamarinPlatform
             {
                 case "tap":
                     var view = Find<View>(Arg(1));
-                    if (view is Button button)
-                        button.SendClicked();
                     foreach (var tap in view.GestureRecognizers.OfType<TapGestureRecognizer>().ToList())
                         tap.SendTapped(view);
                     break;
@@ -182,8 +180,6 @@ namespace XamarinPlatform
                     return ": " + input.Text;
                 case DatePicker picker:
                     return ": " + picker.Date.ToString(picker.Format);
-                case Button button:
-                    return ": " + button.Text;
             }
             return string.Empty;
         }
@@ -191,7 +187,7 @@ namespace XamarinPlatform
         private static List<string> Rows(ListView list)
         {
             return ((ITemplatedItemsView<Cell>)list).TemplatedItems
-                .Select(cell => cell is TextCell text ? $"{text.Text}  {text.Detail}".Trim() : cell.BindingContext?.ToString())
+                .Cast<TextCell>().Select(cell => $"{cell.Text}  {cell.Detail}".Trim())
                 .ToList();
         }
 
@@ -199,7 +195,7 @@ namespace XamarinPlatform
         private static IEnumerable<string> HtmlRows(string html)
         {
             var text = Regex.Replace(html ?? string.Empty, "</t[dh]>", " | ");
-            text = Regex.Replace(text, "</tr>|</p>|<br ?/?>", "\n");
+            text = Regex.Replace(text, "</tr>|</p>", "\n");
             text = WebUtility.HtmlDecode(Regex.Replace(text, "<[^>]*>", string.Empty));
             return text.Split('\n').Select(l => l.Trim().TrimEnd('|').Trim()).Where(l => l.Length > 0);
         }

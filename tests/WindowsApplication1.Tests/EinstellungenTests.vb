@@ -54,20 +54,13 @@ Public Class EinstellungenTests
                 Dim u = Eingerichtet()
                 Dim e = My.Forms.Einstellungen
                 e.Show()
-                e.einstellungenKatEingabe_1.Focus()
-                e.einstellungenKatEingabe_1.Text = "Projekt"
-                e.einstellungenKatEingabe_2.Focus()
                 Assert.Empty(Antworten(Sub() e.einstellungenSpeichernButton.PerformClick()))
                 e = My.Forms.Einstellungen
                 e.Show()
-                e.einstellungenKatEingabe_1.Focus()
-                e.einstellungenKatEingabe_1.Text = "Anders"
-                e.einstellungenKatEingabe_2.Focus()
+                Tippe(e.einstellungenKatEingabe_1, "Anders", e.einstellungenKatEingabe_2)
                 e.einstellungenAbbruchButton.PerformClick()
                 Assert.Equal("Projekt", sKategorieNamen(1))
-                u.ubersichtTagesNotizen.Focus()
-                u.ubersichtTagesNotizen.Text = "Notiz"
-                u.ubersichtTagesNotizenSuchen.Focus()
+                Tippe(u.ubersichtTagesNotizen, "Notiz", u.ubersichtTagesNotizenSuchen)
                 Dim tag = sPfadDaten & "/DTag" & Format(Now.DayOfYear, "000") & ".zef"
                 Assert.Equal("Notiz", File.ReadAllLines(tag)(17))
                 e = My.Forms.Einstellungen
@@ -85,27 +78,16 @@ Public Class EinstellungenTests
         Select Case Programmlauf(Me)
             Case 1
                 Dim u = Eingerichtet()
-                Dim e = My.Forms.Einstellungen
-                e.Show()
-                e.einstellungenKatEingabe_1.Focus()
-                e.einstellungenKatEingabe_1.Text = "Projekt"
-                e.einstellungenKatEingabe_2.Focus()
-                e.einstellungenKatEingabe_2.Text = "Schule"
-                e.einstellungenKatEingabe_1.Focus()
-                Antworten(Sub() e.einstellungenSpeichernButton.PerformClick())
-                Dim klick = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 For Each k In {(u.ubersichtKatName_1, "1:00"), (u.ubersichtKatName_2, "2:00")}
-                    klick.Invoke(k.Item1, {EventArgs.Empty})
+                    Klick(k.Item1)
                     u.ubersichtEingabeZeit.Text = k.Item2
                     u.ubersichtEingabePlusButton.PerformClick()
                 Next
-                e = My.Forms.Einstellungen
+                Dim e = My.Forms.Einstellungen
                 e.Show()
-                e.einstellungenKatEingabe_1.Focus()
-                e.einstellungenKatEingabe_1.Text = ""
-                e.einstellungenKatEingabe_2.Focus()
+                Tippe(e.einstellungenKatEingabe_1, "", e.einstellungenKatEingabe_2)
                 Assert.Equal({"Kategorienamen gelöscht"}, Antworten(Sub() e.einstellungenSpeichernButton.PerformClick()))
-                Assert.Equal({"Schule", ""}, {sKategorieNamen(1), sKategorieNamen(2)})
+                Assert.Equal({"Büro", ""}, {sKategorieNamen(1), sKategorieNamen(2)})
                 Dim zeilen = File.ReadAllLines(sPfadDaten & "/DTag" & Format(Now.DayOfYear, "000") & ".zef")
                 Assert.Equal({"0100", "0200", "0000"}, zeilen.Skip(5).Take(3).Select(Function(z) z.Substring(0, 4)))
         End Select

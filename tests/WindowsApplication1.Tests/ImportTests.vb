@@ -7,9 +7,7 @@ Public Class ImportTests
             Case 1
                 Dim u = Eingerichtet()
                 Antworten(Sub() u.ubersichtBackupButton.PerformClick(), DialogResult.Yes)
-                u.ubersichtTagesNotizen.Focus()
-                u.ubersichtTagesNotizen.Text = "Nach dem Backup"
-                u.ubersichtTagesNotizenSuchen.Focus()
+                Tippe(u.ubersichtTagesNotizen, "Nach dem Backup", u.ubersichtTagesNotizenSuchen)
                 Dim i = My.Forms.Import
                 i.Show()
                 Assert.Equal(Config.sBackupDir & "\DZeit" & Now.Year, i.importDatenPfadEingabe.Text)

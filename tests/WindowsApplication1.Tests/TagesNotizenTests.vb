@@ -6,9 +6,7 @@ Public Class TagesNotizenTests
         Select Case Programmlauf(Me)
             Case 1
                 Dim u = Eingerichtet()
-                u.ubersichtTagesNotizen.Focus()
-                u.ubersichtTagesNotizen.Text = "Kunde Meier besucht"
-                u.ubersichtTagesNotizenSuchen.Focus()
+                Tippe(u.ubersichtTagesNotizen, "Kunde Meier besucht", u.ubersichtTagesNotizenSuchen)
                 u.ubersichtTagesNotizenSuchen.Text = "Huber"
                 Dim t = My.Forms.TagesNotizen
                 t.Show()

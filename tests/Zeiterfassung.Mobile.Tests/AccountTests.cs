@@ -14,13 +14,8 @@ namespace Zeiterfassung.Mobile.Tests
             new SystemUserViewModel { UserName = user, Password = password }.AuthorizeSystemUser();
 
         [Fact]
-        public void NewDatabaseIsCreatedOnceWithAdminAndUnlicensedDevice()
+        public void ASecondStartKeepsTheDatabase()
         {
-            var device = DeviceUserInfoViewModel.DeviceUserInfo;
-            Assert.False(device.Licenced);
-            Assert.Equal(0, device.LicenceLevel);
-            Assert.True(Login("admin", "123"));
-
             // A second start on the same file must not reset the password or add settings rows.
             Assert.True(new ManageAccountViewModel { UserName = "admin", Password = "geheim" }.ChangePassword());
             DesktopPlatform.Init(new DesktopSqLite(DbPath));

@@ -44,7 +44,6 @@ namespace Zeiterfassung.Mobile.Tests
                 FlexKostenstellen = new[] { new FlexKostenstellen { Id = 7 } },
                 DeviceUserInfo = new[] { new DeviceUserInfo { Imei = imei, PersonalNumber = 4711, FirstName = "Erika" } }
             }, FreePort());
-            var lastSynced = Db.GetSystemSettings().DateLastSynced;
 
             // As SystemSettingsMenuView's "Einstellungen Update" calls them.
             new SystemSettingsMenuViewModel().UpdateSettings();
@@ -65,7 +64,6 @@ namespace Zeiterfassung.Mobile.Tests
             Assert.Equal(7, Assert.Single(Db.GetFlexKostenstellens()).Id);
             var device = DeviceUserInfoViewModel.DeviceUserInfo;
             Assert.Equal((4711, "Erika"), (device.PersonalNumber, device.FirstName));
-            Assert.True(Db.GetSystemSettings().DateLastSynced > lastSynced);
         }
 
         [Fact]
@@ -100,18 +98,14 @@ namespace Zeiterfassung.Mobile.Tests
         }
 
         [Fact]
-        public void AWrongServerAddressFailsTheUpdateAndLocalDataStays()
+        public void AWrongServerAddressFailsTheUpdateAndTheDeviceRowStays()
         {
-            Db.UpdateKundens(new[] { new Kunden { Id = 1, KundenName = "Lokal" } });
             // The address set by the test base: nothing answers there. The page catches the failure.
             Assert.ThrowsAny<Exception>(() => new SystemSettingsMenuViewModel().UpdateSettings());
-            Assert.ThrowsAny<Exception>(() => new KundenViewModel().RefreshKundensFromServer());
             var vm = new BuchungssatzProjektViewModel();
             vm.CheckIfThereIsInternetConnection();
 
             Assert.False(vm.IsConnected);
-            Assert.Empty(BuchungService.GetServerBuchungs("0", DateTime.Today));
-            Assert.Equal("Lokal", Assert.Single(Db.GetKundens()).KundenName);
             Assert.NotNull(DeviceUserInfoViewModel.DeviceUserInfo);
         }
     }

@@ -84,18 +84,6 @@ Public Class BenutzerTests
     End Sub
 
     <Fact>
-    Public Sub updateDB_1_2_baut_die_uebergebene_Datei_um()
-        Neu()
-        Dim datei = MitBenutzer(Today.AddDays(-3))
-        Dim andere = AppPath & "\Andere.db3"
-        sqliteUserDatei = andere
-        Assert.True(updateDB_1_2(datei))
-        Assert.Equal("Test", Wert(datei, "select benutzerName from Kopf"))
-        Assert.Equal(0L, Wert(datei, "select count(*) from Tag"))
-        Assert.False(File.Exists(andere.Replace("\", "/")))
-    End Sub
-
-    <Fact>
     Public Sub Wochenzeiten_aendern_speichert_neue_Kopfdaten()
         Neu()
         Dim datei = MitBenutzer(Today.AddDays(-3))

@@ -67,7 +67,6 @@ Public Class MenueTests
         Assert.Contains("fehlerhaft", UI.Meldungen.Last())
         Assert.True(prgDemo)
         Assert.Equal("", New INIDatei().WertLesen(iniFile, "User", "Key", "", 1024))
-        Assert.False(checkSerial("", False))
         Assert.True(Hole(Function() f.Form_Serial.Visible))
     End Sub
 

@@ -28,8 +28,8 @@ Public Module UI
         Return r
     End Function
 
-    Public Sub Warten(bedingung As Func(Of Boolean), Optional sekunden As Integer = 20)
-        Dim ende = Now.AddSeconds(sekunden)
+    Public Sub Warten(bedingung As Func(Of Boolean))
+        Dim ende = Now.AddSeconds(20)
         Do Until Hole(bedingung)
             If Now > ende Then Throw New TimeoutException("Bedingung nicht erreicht; offen: " & Hole(Function() String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name & If(f.Visible, "+", "-")))) & "; Meldungen: " & String.Join(" | ", Meldungen))
             Thread.Sleep(100)

@@ -33,18 +33,14 @@ Public Class WocheTests
         Next
     End Sub
 
-    Private Function Unix(tag As Date) As Integer
-        Return DateTimeToUnix(tag)
-    End Function
-
     <Fact>
     Public Sub Zeiten_eingeben_berechnet_die_Zeile_mit_Pausenregel_und_speichert()
         UI.Run(Sub() Eingabe(3, "700", "12", "", "", "12:30", "1700"))
         Assert.Equal({"07:00", "12:00", "", "", "12:30", "17:00"}, Hole(Function() Enumerable.Range(1, 6).Select(Function(s) Zeit(3, s).Text).ToArray()))
         ' 9:30 brutto is over 9 h: the long pause of 45 min; Soll 8 h
         Assert.Equal("09:30 00:45 08:45 08:00 00:45", Hole(Function() Ergebnis(3)))
-        Assert.Equal(2L, Wert(datei, "select count(*) from Tag where Datum = @datum", Unix(start)))
-        Assert.Equal(45L, Wert(datei, "select tagesSaldo from Saldo where Flags = 1 and Datum = @datum", Unix(start)))
+        Assert.Equal(2L, Wert(datei, "select count(*) from Tag where Datum = @datum", DateTimeToUnix(start)))
+        Assert.Equal(45L, Wert(datei, "select tagesSaldo from Saldo where Flags = 1 and Datum = @datum", DateTimeToUnix(start)))
         ' the week saldo: Wednesday +45, Thursday and Friday -8 h each
         Assert.Equal("-15:15", Hole(Function() CType(Feld(f.Form_Hauptmenue, "SaldoFeldWoche"), Label).Text))
     End Sub
@@ -125,10 +121,10 @@ Public Class WocheTests
                    kommentar(4).Text = "Ostsee"
                    Aufruf(kommentar(4), "OnLostFocus", EventArgs.Empty)
                End Sub)
-        Assert.Equal(2L, Wert(datei, "select Flags from Saldo where Flags between 1 and 9 and Datum = @datum", Unix(start.AddDays(1))))
-        Assert.Equal(0L, Wert(datei, "select tagesSaldo from Saldo where Flags between 1 and 9 and Datum = @datum", Unix(start.AddDays(1))))
-        Assert.Equal("Ostsee", Wert(datei, "select Comment from Saldo where Flags between 1 and 9 and Datum = @datum", Unix(start.AddDays(1))))
-        Assert.Equal(-480L, Wert(datei, "select tagesSaldo from Saldo where Flags = 3 and Datum = @datum", Unix(start.AddDays(2))))
+        Assert.Equal(2L, Wert(datei, "select Flags from Saldo where Flags between 1 and 9 and Datum = @datum", DateTimeToUnix(start.AddDays(1))))
+        Assert.Equal(0L, Wert(datei, "select tagesSaldo from Saldo where Flags between 1 and 9 and Datum = @datum", DateTimeToUnix(start.AddDays(1))))
+        Assert.Equal("Ostsee", Wert(datei, "select Comment from Saldo where Flags between 1 and 9 and Datum = @datum", DateTimeToUnix(start.AddDays(1))))
+        Assert.Equal(-480L, Wert(datei, "select tagesSaldo from Saldo where Flags = 3 and Datum = @datum", DateTimeToUnix(start.AddDays(2))))
         Assert.Equal("-16:00", Hole(Function() CType(Feld(f.Form_Hauptmenue, "SaldoFeldWoche"), Label).Text))
     End Sub
 

@@ -218,7 +218,7 @@ namespace Zeiterfassung.Data
         public int UpdateSystemSettings(SystemSettings systemSettings)
         {
             // Settings are a single row. If none exists, the whole object is inserted, otherwise
-            // the web service URL and the last-sync time are copied onto the existing row.
+            // only the web service URL is copied onto the existing row.
             var settings = _connection.Table<SystemSettings>().FirstOrDefault();
 
             if (settings == null)
@@ -228,7 +228,6 @@ namespace Zeiterfassung.Data
             }
 
             settings.WebServiceBaseUrl = systemSettings.WebServiceBaseUrl;
-            settings.DateLastSynced = systemSettings.DateLastSynced;
             return _connection.Update(settings);
         }
 
@@ -297,8 +296,8 @@ namespace Zeiterfassung.Data
                 VorlauftastenName = actionType.VorlauftastenName
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            _SQLCon.Insert(newActionType);
-            return _SQLCon.Table<Vorlauftasten>().FirstOrDefault(b => b.Id == newActionType.Id);
+            int newId = _SQLCon.Insert(newActionType);
+            return _SQLCon.Table<Vorlauftasten>().FirstOrDefault(b => b.Id == newId);
         }
 
         public void UpdateActionType(Vorlauftasten _ActionType)
@@ -349,8 +348,8 @@ namespace Zeiterfassung.Data
 				ProjektNumber = Auftrag.ProjektNumber
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            _SQLCon.Insert(newAuftrag);
-            return _SQLCon.Table<Auftrag>().FirstOrDefault(b => b.Id == newAuftrag.Id);
+            int newId = _SQLCon.Insert(newAuftrag);
+            return _SQLCon.Table<Auftrag>().FirstOrDefault(b => b.Id == newId.ToString());
         }
 
         public Auftrag UpdateAuftrag(Auftrag _Auftrag)
@@ -402,8 +401,8 @@ namespace Zeiterfassung.Data
             // Only the Id is carried over to the new row.
             var newKostenstellen = new Kostenstellen { Id = Kostenstellen.Id };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            _SQLCon.Insert(newKostenstellen);
-            return _SQLCon.Table<Kostenstellen>().FirstOrDefault(b => b.Id == newKostenstellen.Id);
+            int newId = _SQLCon.Insert(newKostenstellen);
+            return _SQLCon.Table<Kostenstellen>().FirstOrDefault(b => b.Id == newId);
         }
 
         public void UpdateKostenstellen(Kostenstellen _Kostenstellen)
@@ -457,8 +456,8 @@ namespace Zeiterfassung.Data
                 KundenNumber = _Kunden.KundenNumber
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            _SQLCon.Insert(newKunden);
-            return _SQLCon.Table<Kunden>().FirstOrDefault(b => b.Id == newKunden.Id);
+            int newId = _SQLCon.Insert(newKunden);
+            return _SQLCon.Table<Kunden>().FirstOrDefault(b => b.Id == newId);
         }
 
         public Kunden UpdateKunden(Kunden _Kunden)
@@ -513,8 +512,8 @@ namespace Zeiterfassung.Data
                 KundenNumber = _Projekt.KundenNumber
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            _SQLCon.Insert(newProjekt);
-            return _SQLCon.Table<Projekt>().FirstOrDefault(b => b.Id == newProjekt.Id);
+            int newId = _SQLCon.Insert(newProjekt);
+            return _SQLCon.Table<Projekt>().FirstOrDefault(b => b.Id == newId);
         }
 
         public Projekt UpdateProjekt(Projekt _Projekt)
@@ -567,8 +566,8 @@ namespace Zeiterfassung.Data
                 VorlauftastenName = _Vorlauftasten.VorlauftastenName
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            _SQLCon.Insert(newVorlauftasten);
-            return _SQLCon.Table<Vorlauftasten>().FirstOrDefault(b => b.Id == newVorlauftasten.Id);
+            int newId = _SQLCon.Insert(newVorlauftasten);
+            return _SQLCon.Table<Vorlauftasten>().FirstOrDefault(b => b.Id == newId);
         }
 
         public Vorlauftasten UpdateVorlauftasten(Vorlauftasten _Vorlauftasten)
@@ -627,8 +626,8 @@ namespace Zeiterfassung.Data
                 GrouppeNr = _AuftragPositionen.GrouppeNr
             };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            _SQLCon.Insert(newAuftragPositionen);
-            return _SQLCon.Table<AuftragPositionen>().FirstOrDefault(b => b.Id == newAuftragPositionen.Id);
+            int newId = _SQLCon.Insert(newAuftragPositionen);
+            return _SQLCon.Table<AuftragPositionen>().FirstOrDefault(b => b.Id == newId);
         }
 
         public AuftragPositionen UpdateAuftragPositionen(AuftragPositionen _AuftragPositionen)
@@ -669,14 +668,14 @@ namespace Zeiterfassung.Data
             return _connection.Table<FlexKostenstellen>().Select(b => b).ToList();
         }
 
-        public FlexKostenstellen GetFlexKostenstellen(int id)
+        public Kostenstellen GetFlexKostenstellen(int id)
         {
-            return _connection.Table<FlexKostenstellen>().FirstOrDefault(b => b.Id == id);
+            return _connection.Table<Kostenstellen>().FirstOrDefault(b => b.Id == id);
         }
 
         public void DeleteFlexKostenstellen(int id)
         {
-            _connection.Delete<FlexKostenstellen>(id);
+            _connection.Delete<Kostenstellen>(id);
         }
 
         public FlexKostenstellen AddFlexKostenstellen(FlexKostenstellen FlexKostenstellen)
@@ -684,8 +683,8 @@ namespace Zeiterfassung.Data
             // Only the Id is carried over to the new row.
             var newFlexKostenstellen = new FlexKostenstellen { Id = FlexKostenstellen.Id };
             var _SQLCon = DependencyService.Get<ISqLite>().GetConnection();
-            _SQLCon.Insert(newFlexKostenstellen);
-            return _SQLCon.Table<FlexKostenstellen>().FirstOrDefault(b => b.Id == newFlexKostenstellen.Id);
+            int newId = _SQLCon.Insert(newFlexKostenstellen);
+            return _SQLCon.Table<FlexKostenstellen>().FirstOrDefault(b => b.Id == newId);
         }
 
         public void UpdateFlexKostenstellen(FlexKostenstellen _FlexKostenstellen)

@@ -1,4 +1,3 @@
-using System;
 using Xamarin.Forms;
 using Zeiterfassung.Data;
 using Zeiterfassung.Models;
@@ -12,16 +11,12 @@ namespace Zeiterfassung.ViewModels
     {
         /// <summary>
         /// This device's row from the server (api/DeviceUserInfo/{IMEI}) replaces the local one, which
-        /// DeviceUserInfoViewModel reads; the time of the sync is kept in the settings.
+        /// DeviceUserInfoViewModel reads.
         /// </summary>
         public void UpdateSettings()
         {
-            var db = new ZeiterfassungDb();
             var imei = DependencyService.Get<ISettingsService>().GetSettings().Handy.IMEI;
-            db.UpdateDeviceUserInfo(UtilityService.GetFromServer<DeviceUserInfo>($"api/DeviceUserInfo/{Uri.EscapeDataString(imei)}"));
-            var settings = db.GetSystemSettings();
-            settings.DateLastSynced = DateTime.Now;
-            db.UpdateSystemSettings(settings);
+            new ZeiterfassungDb().UpdateDeviceUserInfo(UtilityService.GetFromServer<DeviceUserInfo>($"api/DeviceUserInfo/{imei}"));
         }
     }
 }

@@ -15,10 +15,7 @@ namespace Zeiterfassung.ViewModels
 
         public void Speichern()
         {
-            var db = new ZeiterfassungDb();
-            var settings = db.GetSystemSettings() ?? new SystemSettings();
-            settings.WebServiceBaseUrl = WebServiceBaseUrl;
-            db.UpdateSystemSettings(settings);
+            new ZeiterfassungDb().UpdateSystemSettings(new SystemSettings { WebServiceBaseUrl = WebServiceBaseUrl });
         }
     }
 }
