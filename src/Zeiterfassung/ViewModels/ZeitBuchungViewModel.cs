@@ -144,6 +144,7 @@ namespace Zeiterfassung.ViewModels
             catch (Exception ex)
             {
                 var msg = ex.Message;
+                UtilityService.ShowMessage(msg);
             }
 
             // Refresh runs even when saving fails, so the list always reflects what is actually
@@ -196,6 +197,7 @@ namespace Zeiterfassung.ViewModels
             catch (Exception ex)
             {
                 var msg = ex.Message;
+                UtilityService.ShowMessage(msg);
             }
             try
             {
@@ -247,6 +249,7 @@ namespace Zeiterfassung.ViewModels
             catch (Exception ex)
             {
                 var msg = ex.Message;
+                UtilityService.ShowMessage(msg);
             }
             try
             {
