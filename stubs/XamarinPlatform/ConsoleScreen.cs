@@ -139,13 +139,14 @@ namespace XamarinPlatform
             }
         }
 
-        // A new page on top appears, the one it covers disappears, as on the phone.
+        // A new page on top appears and can show alerts, the one it covers disappears, as on the phone.
         private void Update()
         {
             if (Top == _shown)
                 return;
             _shown?.SendDisappearing();
             _shown = Top;
+            _shown.IsPlatformEnabled = true;
             _shown.SendAppearing();
         }
 

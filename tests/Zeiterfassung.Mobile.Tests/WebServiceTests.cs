@@ -5,6 +5,7 @@ using System.Text.Json;
 using Microsoft.AspNetCore.Builder;
 using Xamarin.Forms;
 using Xunit;
+using XamarinPlatform;
 using Zeiterfassung.Models;
 using Zeiterfassung.Services;
 using Zeiterfassung.Services.Interface;
@@ -100,8 +101,12 @@ namespace Zeiterfassung.Mobile.Tests
         [Fact]
         public void AWrongServerAddressFailsTheUpdateAndTheDeviceRowStays()
         {
-            // The address set by the test base: nothing answers there. The page catches the failure.
+            // The address set by the test base: nothing answers there. The page shows the failure.
             Assert.ThrowsAny<Exception>(() => new SystemSettingsMenuViewModel().UpdateSettings());
+            var screen = new ConsoleScreen(new App(), TextWriter.Null);
+            screen.Do("tap ImageEinstellungen");
+            screen.Do("tap LabelEinstellungenUpdate");
+            Assert.Single(screen.Messages);
             var vm = new BuchungssatzProjektViewModel();
             vm.CheckIfThereIsInternetConnection();
 

@@ -84,12 +84,13 @@ namespace Zeiterfassung.Views
                 _AuftragViewModel.RefreshAuftragsFromServer();
                 _TaetigkeitenViewModel.RefreshAuftragPositionensFromServer();
                 _KostenstellenViewModel.RefreshKostenstellensFromServer();
-                // Any exception is swallowed, so a failure stops the remaining refreshes without
-                // any message to the user.
+                // Any exception stops the remaining refreshes and is shown to the user in a
+                // message.
                 _FlexKostenstellenViewModel.RefreshFlexKostenstellensFromServer();
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                await DisplayAlert("Fehler", ex.Message, "OK");
             }
         }
 
