@@ -22,31 +22,6 @@ Partial Module Prozeduren
         ' Month names indexed 1 to 12 so that a month number can be used directly as the index.
         ' Element 0 is never assigned.
         Dim i(12) As String
-        Dim ua, ub, uc, ud, ue As Integer
-        Dim uf, ug, uh, ui, uj As Integer
-        Dim uk, ul, um, un, uo As Integer
-        Dim up, uq, ur, us, ut As Integer
-        Dim uu, uv, uw, ux, uy As Integer
-        Dim uz, uaa, uab, uac, uad As Integer
-        Dim uae, uaf, uag, uah, uai As Integer
-        Dim uaj, uak, ual, uam, uan As Integer
-        Dim uao, uap, uaq, uar, uas As Integer
-        Dim uat, uau, uav, uaw, uax As Integer
-        Dim uay, uaz, uba, ubb, ubc As Integer
-        Dim ubd, ube, ubf, ubg, ubh As Integer
-        Dim ubi, ubj, ubk, ubl, ubm As Integer
-        Dim ubn, ubo, ubp, ubq, ubr As Integer
-        Dim ubs, ubt, ubu, ubv, ubw As Integer
-        Dim ubx, uby, ubz, uca, ucb As Integer
-        Dim ucc, ucd, uce, ucf, ucg As Integer
-        Dim uch, uci, ucj, uck, ucl As Integer
-        Dim ucm, ucn, uco, ucp, ucq As Integer
-        Dim ucr, ucs, uct, ucu, ucv As Integer
-        Dim ucw, ucx, ucy, ucz, uda As Integer
-        Dim udb, udc, udd, ude, udf As Integer
-        Dim udg, udh, udi, udj, udk As Integer
-        Dim udl, udm, udn, udo, udp As Integer
-        Dim udq, udr, uds, udt As Integer
 
         If iMonat < 1 Then iMonat = 1
         If iMonat > 9 Then iMonat = 9
