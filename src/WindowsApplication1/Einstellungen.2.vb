@@ -84,9 +84,10 @@ Partial Public Class Einstellungen
             Cursor = Cursors.Default
 
           Catch ex As Exception
-            ' On a copy failure the data folder is not switched here and nothing is deleted. Files
-            ' already copied stay in the new folder.
+            ' On a copy failure the text box is put back, so the data folder is not switched and
+            ' nothing is deleted. Files already copied stay in the new folder.
             MessageBox.Show("Beim Kopieren sind Fehler aufgetreten! Die Daten konnten nicht kopiert werden.", "Fehler")
+            einstellungenDatenSpeichern.Text = Config.sDatenDir
             Cursor = Cursors.Default
             Exit Select
           End Try
@@ -139,8 +140,8 @@ Partial Public Class Einstellungen
     End If
 
     Call CheckKatLesen()
-    ' This is written on every save. If the move was declined, the text box has already been put
-    ' back to the old folder.
+    ' This is written on every save. If the move was declined or failed, the text box has already
+    ' been put back to the old folder.
     Config.sDatenDir = einstellungenDatenSpeichern.Text
     Config.sBackupDir = einstellungenBackupSpeichern.Text
     If Config.sFormZoom <> einstellungenZoomProzent.Value Then

@@ -108,6 +108,14 @@ Public Class EinstellungenTests
                 Antworten(Sub() e.einstellungenPfadBackupButton.PerformClick())
                 Assert.Equal(Ordner() & "/Daten/Backup", e.einstellungenBackupSpeichern.Text)
                 Assert.Empty(Antworten(Sub() e.einstellungenSpeichernButton.PerformClick()))
+                ' Another data folder, but a file stands in its place: the copy fails and the data folder stays.
+                Dim vorher = Config.sDatenDir
+                File.WriteAllText(Ordner() & "/Neu", "")
+                e = My.Forms.Einstellungen
+                e.Show()
+                e.einstellungenDatenSpeichern.Text = Ordner() & "/Neu"
+                Assert.Equal({"Neuer Datenordner", "Fehler"}, Antworten(Sub() e.einstellungenSpeichernButton.PerformClick(), DialogResult.Yes))
+                Assert.Equal(vorher, Config.sDatenDir)
         End Select
     End Sub
 
