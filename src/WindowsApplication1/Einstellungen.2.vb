@@ -487,9 +487,9 @@ Partial Public Class Einstellungen
       KeyCode = 1
     End If
     zeichen = Chr(KeyAsc)
-    ' Backspace always passes, even when the value is out of range, so a bad entry can still be
-    ' shortened.
-    If InStr(allowedChars, zeichen) <> 0 Or KeyAsc = 8 Then
+    ' Backspace and the other control keys (such as the editing shortcuts) always pass, even when
+    ' the value is out of range, so a bad entry can still be shortened.
+    If InStr(allowedChars, zeichen) <> 0 Or KeyAsc < 32 Then
     Else
       If KeyCode = 1 Then
         ' The character is not in the allowed character list.

@@ -87,9 +87,10 @@ Partial Public Class Einstellungen
 		End If
 		
 		Zeichen = Chr(keyAscii) 'Das Zeichen so lange verwerfen, wie es nicht in der "erlaubt"-Anzeige steht
-		' Backspace passes this test whatever Anzeige holds. A field whose preview fails the range
+		' Backspace and the other control characters (such as the editing shortcuts) pass this test
+		' whatever Anzeige holds. A field whose preview fails the range
 		' checks can still be shortened, and no beep or message follows.
-		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii = 8 Then 'und kein BackSpace ist.
+		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii < 32 Then 'und kein Steuerzeichen ist.
 			'nix
 		Else
 			' Zahl stays 0 unless a range check fired. A range error therefore gets the message
@@ -162,7 +163,7 @@ Partial Public Class Einstellungen
 		End If
 		
 		Zeichen = Chr(keyAscii) 'Das Zeichen so lange verwerfen, wie es nicht in der "erlaubt"-Anzeige steht
-		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii = 8 Then 'und kein BackSpace ist.
+		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii < 32 Then 'und kein Steuerzeichen ist.
 			'nix
 		Else
 			If Zahl = 1 Then 'Falls ein Fehler ausgelöst wurde, eine Meldung anzeigen.
@@ -231,7 +232,7 @@ Partial Public Class Einstellungen
 		End If
 		
 		Zeichen = Chr(keyAscii) 'Das Zeichen so lange verwerfen, wie es nicht in der "erlaubt"-Anzeige steht
-		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii = 8 Then 'und kein BackSpace ist.
+		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii < 32 Then 'und kein Steuerzeichen ist.
 			'nix
 		Else
 			If Zahl = 1 Then 'Falls ein Fehler ausgelöst wurde, eine Meldung anzeigen.
@@ -300,7 +301,7 @@ Partial Public Class Einstellungen
 		End If
 		
 		Zeichen = Chr(keyAscii) 'Das Zeichen so lange verwerfen, wie es nicht in der "erlaubt"-Anzeige steht
-		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii = 8 Then 'und kein BackSpace ist.
+		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii < 32 Then 'und kein Steuerzeichen ist.
 			'nix
 		Else
 			If Zahl = 1 Then 'Falls ein Fehler ausgelöst wurde, eine Meldung anzeigen.
@@ -369,7 +370,7 @@ Partial Public Class Einstellungen
 		End If
 		
 		Zeichen = Chr(keyAscii) 'Das Zeichen so lange verwerfen, wie es nicht in der "erlaubt"-Anzeige steht
-		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii = 8 Then 'und kein BackSpace ist.
+		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii < 32 Then 'und kein Steuerzeichen ist.
 			'nix
 		Else
 			If Zahl = 1 Then 'Falls ein Fehler ausgelöst wurde, eine Meldung anzeigen.
@@ -438,7 +439,7 @@ Partial Public Class Einstellungen
 		End If
 		
 		Zeichen = Chr(keyAscii) 'Das Zeichen so lange verwerfen, wie es nicht in der "erlaubt"-Anzeige steht
-		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii = 8 Then 'und kein BackSpace ist.
+		If InStr(Anzeige, Zeichen) <> 0 Or keyAscii < 32 Then 'und kein Steuerzeichen ist.
 			'nix
 		Else
 			If Zahl = 1 Then 'Falls ein Fehler ausgelöst wurde, eine Meldung anzeigen.

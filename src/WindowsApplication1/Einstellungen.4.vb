@@ -103,9 +103,9 @@ Partial Public Class Einstellungen
 
         Dim zeichen As String = Chr(KeyAscii)
 
-        ' Backspace passes even when a range check failed, so an invalid value can always be
-        ' shortened.
-        If InStr(Gueltig, zeichen) <> 0 Or KeyAscii = 8 Then
+        ' Backspace and the other control keys pass even when a range check failed, so an invalid
+        ' value can always be shortened.
+        If InStr(Gueltig, zeichen) <> 0 Or KeyAscii < 32 Then
             ' alles ok
         Else
             ' Only the range checks raise a message; any other refused key just beeps.

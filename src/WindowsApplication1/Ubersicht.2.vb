@@ -86,9 +86,9 @@ Partial Public Class Ubersicht
             numError = 1
         End If
         InputErrorStr = Chr(KeyAscii)
-        ' Backspace (8) is always let through, even when the value checks failed, so the user can
-        ' still delete out of a bad entry.
-        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii = 8 Then
+        ' Backspace (8) and the other control keys are always let through, even when the value
+        ' checks failed, so the user can still delete out of a bad entry.
+        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii < 32 Then
         Else
             If numError = 1 Then
                 ' numError takes the dialog result here. This relies on Option Strict Off to turn
@@ -174,7 +174,7 @@ Partial Public Class Ubersicht
             numError = 1
         End If
         InputErrorStr = Chr(KeyAscii)
-        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii = 8 Then
+        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii < 32 Then
         Else
             If numError = 1 Then
                 numError = MsgBox("Die Stundenzahl '" & CStr(aktTextfeldStr) & "' ist ungültig!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Fehler bei der Eingabe")
@@ -300,7 +300,7 @@ Partial Public Class Ubersicht
             numError = 1
         End If
         InputErrorStr = Chr(KeyAscii)
-        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii = 8 Then
+        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii < 32 Then
         Else
             If numError = 1 Then
                 numError = MsgBox("Die Stundenzahl '" & CStr(aktTextfeldStr) & "' ist ungültig!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Fehler bei der Eingabe")
@@ -369,7 +369,7 @@ Partial Public Class Ubersicht
             numError = 1
         End If
         InputErrorStr = Chr(KeyAscii)
-        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii = 8 Then
+        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii < 32 Then
         Else
             If numError = 1 Then
                 numError = MsgBox("Die Stundenzahl '" & CStr(aktTextfeldStr) & "' ist ungültig!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Fehler bei der Eingabe")
@@ -438,7 +438,7 @@ Partial Public Class Ubersicht
             numError = 1
         End If
         InputErrorStr = Chr(KeyAscii)
-        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii = 8 Then
+        If InStr(Korrekt, InputErrorStr) <> 0 Or KeyAscii < 32 Then
         Else
             If numError = 1 Then
                 numError = MsgBox("Die Stundenzahl '" & CStr(aktTextfeldStr) & "' ist ungültig!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Fehler bei der Eingabe")

@@ -72,8 +72,9 @@ Partial Public Class Ubersicht
         End If
 
         strEing = Chr(KeyAscii)
-        ' Backspace (8) is always let through, even when the resulting text fails a check.
-        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii = 8 Then
+        ' Backspace (8) and the other control keys are always let through, even when the resulting
+        ' text fails a check.
+        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii < 32 Then
         Else
             If TextOK = 1 Then
                 TextOK = MsgBox("Die Stundenzahl '" & StrCheck & "' ist ungültig!", MsgBoxStyle.Critical, "Fehler bei der Eingabe")
@@ -136,7 +137,7 @@ Partial Public Class Ubersicht
         End If
 
         strEing = Chr(KeyAscii)
-        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii = 8 Then
+        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii < 32 Then
         Else
             If TextOK = 1 Then
                 TextOK = MsgBox("Die Stundenzahl '" & StrCheck & "' ist ungültig!", MsgBoxStyle.Critical, "Fehler bei der Eingabe")
@@ -197,7 +198,7 @@ Partial Public Class Ubersicht
         End If
 
         strEing = Chr(KeyAscii)
-        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii = 8 Then
+        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii < 32 Then
         Else
             If TextOK = 1 Then
                 TextOK = MsgBox("Die Stundenzahl '" & StrCheck & "' ist ungültig!", MsgBoxStyle.Critical, "Fehler bei der Eingabe")
@@ -258,7 +259,7 @@ Partial Public Class Ubersicht
         End If
 
         strEing = Chr(KeyAscii)
-        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii = 8 Then
+        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii < 32 Then
         Else
             If TextOK = 1 Then
                 TextOK = MsgBox("Die Stundenzahl '" & StrCheck & "' ist ungültig!", MsgBoxStyle.Critical, "Fehler bei der Eingabe")
@@ -319,7 +320,7 @@ Partial Public Class Ubersicht
         End If
 
         strEing = Chr(KeyAscii)
-        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii = 8 Then
+        If InStr(erlaubteZeichen, strEing) <> 0 Or KeyAscii < 32 Then
         Else
             If TextOK = 1 Then
                 TextOK = MsgBox("Die Stundenzahl '" & StrCheck & "' ist ungültig!", MsgBoxStyle.Critical, "Fehler bei der Eingabe")

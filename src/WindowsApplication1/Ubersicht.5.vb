@@ -368,8 +368,9 @@ Partial Public Class Ubersicht
         End If
 
         Char1 = Chr(KeyAscii)
-        ' Backspace (8) always passes, so a user can delete out of any state.
-        If (InStr(Zulaessig, Char1) <> 0) Or KeyAscii = 8 Then
+        ' Backspace (8) and the other control keys always pass, so a user can delete out of any
+        ' state.
+        If (InStr(Zulaessig, Char1) <> 0) Or KeyAscii < 32 Then
             'Der Eintrag ist okay
         Else
             If Fehler = 1 Then

@@ -430,8 +430,8 @@ Partial Public Class Ubersicht
 
         char_buffer = Chr(KeyAscii)
 
-        ' Backspace (8) always passes.
-        If InStr(strOK, char_buffer) <> 0 Or KeyAscii = 8 Then
+        ' Backspace (8) and the other control keys pass, but not the 12 that "+" and "-" became.
+        If InStr(strOK, char_buffer) <> 0 Or (KeyAscii < 32 And KeyAscii <> 12) Then
         Else
             If fehler = 1 Then
                 fehler = MsgBox("Die Stundenzahl '" & strInput & "' ist ungültig!", MsgBoxStyle.Critical, "Fehler bei der Eingabe")
