@@ -28,6 +28,7 @@ Public Class Import
     Private Sub importierenOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles importierenOK.Click
         Dim iTag As Integer = 0
         Dim sDatenDirZiel As String = Config.sDatenDir + "\DZeit" + sJahrNow
+        Dim sZwischenDir As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), System.IO.Path.GetRandomFileName())
 
         importierenProgressBar.Maximum = 367
         importierenProgressBar.Step = 1
@@ -44,19 +45,21 @@ Public Class Import
         Try
             If My.Computer.FileSystem.DirectoryExists(sImportPfad) Then
 
-                My.Computer.FileSystem.CopyFile(sImportPfad + "\ZEinstellungen.zef", sDatenDirZiel + "\ZEinstellungen.zef", True)
-                My.Computer.FileSystem.CopyFile(sImportPfad + "\Auswertung.zef", sDatenDirZiel + "\Auswertung.zef", True)
+                My.Computer.FileSystem.CreateDirectory(sZwischenDir)
+                My.Computer.FileSystem.CopyFile(sImportPfad + "\ZEinstellungen.zef", sZwischenDir + "\ZEinstellungen.zef", True)
+                My.Computer.FileSystem.CopyFile(sImportPfad + "\Auswertung.zef", sZwischenDir + "\Auswertung.zef", True)
 
-                ' A missing day file throws into the Catch. Files copied before it stay
-                ' overwritten, so the import can be partial.
+                ' All files are first read into a temporary folder. A missing or unreadable
+                ' day file throws into the Catch before any target file is overwritten.
                 For iTag = 1 To iMaxTage
                     'Daten kopieren
                     importierenProgressBar.PerformStep()
                     ' Day 7 becomes DTag007.zef.
                     My.Computer.FileSystem.CopyFile(sImportPfad + "\DTag" + Format(iTag, "000") + ".zef",
-                                                    sDatenDirZiel + "\DTag" + Format(iTag, "000") + ".zef", True)
+                                                    sZwischenDir + "\DTag" + Format(iTag, "000") + ".zef", True)
 
                 Next iTag
+                My.Computer.FileSystem.CopyDirectory(sZwischenDir, sDatenDirZiel, True)
             Else
                 MessageBox.Show("Datenordner nicht gefunden!", "Fehler")
                 sImportPfad = Config.sBackupDir + "\DZeit" + sJahrNow
@@ -64,8 +67,12 @@ Public Class Import
             End If
 
         Catch ex As Exception
-            MessageBox.Show("Daten im gewählten Ordner nicht gefunden!", "Fehler")
+            MessageBox.Show("Daten im gewählten Ordner konnten nicht übernommen werden!" + vbCrLf + ex.Message, "Fehler")
             Exit Sub
+        Finally
+            If My.Computer.FileSystem.DirectoryExists(sZwischenDir) Then
+                My.Computer.FileSystem.DeleteDirectory(sZwischenDir, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
+            End If
         End Try
 
 

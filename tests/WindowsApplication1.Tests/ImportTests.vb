@@ -18,6 +18,12 @@ Public Class ImportTests
                 i.importDatenPfadEingabe.Text = Ordner() & "/Daten/Zeiterfassung"
                 Assert.Equal({"Falscher Dateiordner"}, Antworten(Sub() i.importierenOK.PerformClick()))
                 i.importDatenPfadEingabe.Text = Ordner() & "/Daten/Backup/DZeit" & Now.Year
+                ' A day file missing in the backup stops the import before any data is replaced.
+                Dim fehlt = i.importDatenPfadEingabe.Text & "/DTag" & Format(iMaxTage, "000") & ".zef"
+                File.Move(fehlt, fehlt & ".weg")
+                Assert.Equal({"Fehler"}, Antworten(Sub() i.importierenOK.PerformClick()))
+                Assert.Equal("Nach dem Backup", File.ReadAllLines(sPfadDaten & "/DTag" & Format(Now.DayOfYear, "000") & ".zef")(17))
+                File.Move(fehlt & ".weg", fehlt)
                 Assert.Empty(Antworten(Sub() i.importierenOK.PerformClick()))
                 Assert.False(i.Visible)
                 Assert.Equal("", u.ubersichtTagesNotizen.Text)
