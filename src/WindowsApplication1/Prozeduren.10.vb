@@ -16,18 +16,18 @@ Partial Module Prozeduren
             If Math.Abs(Wert) < 60 Then
                 ' Below one hour the whole value is minutes. Fix truncates, so 5 minutes become 8
                 ' hundredths, not 8.33.
-                Stu = Trim(Str(Fix(Wert * (100 / 60))))
+                Stu = Trim(Str(Fix(Math.Abs(Wert) * (100 / 60))))
                 ' Pads single digits so that 5 minutes read .08 and not .8.
                 If Len(Stu) = 1 Then Stu = "0" + Stu
             Else
-                ' Right of Str takes the last two digits as the minutes. The hour part and its
-                ' sign are built below from Fix(Wert / 100).
+                ' Right of Str takes the last two digits as the minutes. The hour part is built
+                ' below from Fix(Wert / 100), and its sign from Wert.
                 Stu = Trim(Str(Fix(Val(Right(Str(Wert), 2)) * (100 / 60))))
                 If Len(Stu) = 1 Then Stu = "0" + Stu
             End If
             ' Str and Val both use a period as decimal separator regardless of culture, so they
             ' match here. Only Format applies the local separator.
-            Stu = Str(Fix(Wert / 100)) + "." + Stu
+            Stu = If(Wert < 0, "-", "") + Trim(Str(Math.Abs(Fix(Wert / 100)))) + "." + Stu
             ZFormat = Format(Val(Stu), "###0.00")
         Else
             ' Without the option the minutes stay after the point, so 130 shows as 1.30.
