@@ -172,12 +172,12 @@ Partial Module Prozeduren
             sZSpeicher(iZSp + 2, 1) = "Total"
             sZSpeicher(iZSp + 3, 1) = "Prozent"
             sZSpeicher(iZSp + 1, 1) = "Nicht zugeordnet"
-            sZSpeicher(iZSp + 1 + iBeschriftung, 1 + iBeschriftung) = ZFormat(iZt)
-            If iZt > 0 And sGtot > 0 Then
-                sZSpeicher(iZSp + 2 + iBeschriftung, 1 + iBeschriftung) = Format(ProzentMinuten(iZt) / ProzentMinuten(sGtot), "0.00%")
-            Else
-                sZSpeicher(iZSp + 2 + iBeschriftung, 1 + iBeschriftung) = Format(0, "0.00%")
-            End If
+        End If
+        sZSpeicher(iZSp + 1 + iBeschriftung, 1 + iBeschriftung) = ZFormat(iZt)
+        If iZt > 0 And sGtot > 0 Then
+            sZSpeicher(iZSp + 2 + iBeschriftung, 1 + iBeschriftung) = Format(ProzentMinuten(iZt) / ProzentMinuten(sGtot), "0.00%")
+        Else
+            sZSpeicher(iZSp + 2 + iBeschriftung, 1 + iBeschriftung) = Format(0, "0.00%")
         End If
         iXSpeicher = iZSp + 2 + iBeschriftung
         iYSpeicher = 11 + iBeschriftung
