@@ -275,7 +275,7 @@ Partial Module Prozeduren
             End If
         End If
 
-        ' Any exception in this block is swallowed without a message. The fields after the failing
+        ' Any exception in this block is reported in a message box. The fields after the failing
         ' line keep their previous text, and the two calculations at the end are skipped too.
         Try
 
@@ -297,6 +297,7 @@ Partial Module Prozeduren
             ProzentRechnenAnzeigen()
 
         Catch ex As Exception
+            Microsoft.VisualBasic.MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
