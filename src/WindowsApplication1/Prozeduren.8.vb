@@ -166,7 +166,7 @@ Partial Module Prozeduren
 
                 If (Summe(iTotalZeit, iKTotal) > 2400) Then
                     MessageBox.Show("Die berechnete Zeit darf nicht grösser als 24:00 sein!", "Falsche Zeiteingabe")
-                    iStopStartZeit = 0
+                    iStopStartZeit = AnzeigeVal("-" & Format(Now(), "HH:mm"))
                 Else
                     Call AuswertungUpdate(iTotalZeit)
                     Call AuswertungSpeichern()

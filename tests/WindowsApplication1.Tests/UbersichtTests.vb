@@ -136,6 +136,16 @@ Public Class UbersichtTests
         u.ubersichtStopuhrLoschenButton.PerformClick()
         Assert.True(u.ubersichtEinstellungenButton.Enabled)
         Assert.Equal({"0030", "0015"}, TagDatei().Skip(6).Take(2).Select(Function(z) z.Substring(0, 4)))
+        ' A switch that would take Projekt past 24:00 is refused, and Büro's time starts at the switch.
+        Klick(u.ubersichtKatName_1)
+        u.ubersichtEingabeZeit.Text = "23:00"
+        u.ubersichtEingabePlusButton.PerformClick()
+        u.ubersichtStartStopButton_1.PerformClick()
+        iStopStartZeit = Summe(iStopStartZeit, 45)
+        Assert.Equal({"Falsche Zeiteingabe"}, Antworten(Sub() u.ubersichtStartStopButton_2.PerformClick()))
+        iStopStartZeit = Summe(iStopStartZeit, 10)
+        u.ubersichtStartStopButton_2.PerformClick()
+        Assert.Equal("0:25", u.ubersichtKatZeit_2.Text)
     End Sub
 
     <Fact>
