@@ -313,7 +313,7 @@ Partial Module Prozeduren
         For i = 0 To 11
             ' The share is shown only when the category has time and the current day has a value.
             ' Otherwise the category shows 0%.
-            If (Val(Left(Auswertung.sKatTotal(i), 6)) > 0) And (Val(Left(Auswertung.sTagDaten(iTag), 6)) > 0) Then
+            If (Val(Left(Auswertung.sKatTotal(i), 6)) > 0) And (Val(Left(Auswertung.sTagDaten(iTag), 6)) > 0) And (iProzBasis > 0) Then
                 ' Both values pass through ProzentMinuten so the ratio compares minutes, not HHMM
                 ' numbers. Format "0%" multiplies by 100, so 0.25 shows as 25%.
                 fProz = ProzentMinuten(Val(Left(Auswertung.sKatTotal(i), 6))) / ProzentMinuten(iProzBasis)
