@@ -284,8 +284,10 @@ Partial Module Prozeduren
             archiv.Close()
 
         Catch ex As Exception
-            ZEinstellungenPrufen()
-            ZEinstellungenLesen(sPfadDaten)
+            If ZEPfad <> sPfadDaten Or My.Computer.FileSystem.FileExists(sPfadDaten & "\ZEinstellungen.zef") = False Then
+                ZEinstellungenPrufen()
+                ZEinstellungenLesen(sPfadDaten)
+            End If
         End Try
         Ubersicht.ubersichtTimer.Start()
     End Sub
