@@ -43,7 +43,7 @@ Public Class TagesNotizen
 		Next
 		DTagLesen(iTag)
 		My.Computer.Clipboard.Clear()
-		My.Computer.Clipboard.SetText(sZP)
+		If sZP <> "" Then My.Computer.Clipboard.SetText(sZP)
 		' Clears all 56 by 16 entries of the shared sZSpeicher buffer after every copy.
 		For bunr = 0 To 15
 			For iTagL = 0 To 55

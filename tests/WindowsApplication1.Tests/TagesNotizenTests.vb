@@ -11,6 +11,7 @@ Public Class TagesNotizenTests
                 Dim t = My.Forms.TagesNotizen
                 t.Show()
                 Assert.Equal("Keine Übereinstimmung mit «Huber» gefunden!", t.tagesnotizenAnzeige.Text)
+                t.tagesnotizenZwischenablage.PerformClick()
                 t.Close()
                 u.ubersichtTagesNotizenSuchen.Text = " Meier "
                 t = My.Forms.TagesNotizen
