@@ -311,10 +311,10 @@ Partial Public Class Ubersicht
     End Sub
 
     ''' <summary>
-    ''' This handler is bound to TextChanged, not Click, so any change to this field's text,
-    ''' including one made in code, resets the selection to 0 and redraws the overview.
+    ''' This handler is bound to Click, so only a click on this field resets the selection to 0
+    ''' and redraws the overview.
     ''' </summary>
-    Private Sub ubersichtKatZeit_0_TextChanged(sender As System.Object, e As System.EventArgs) Handles ubersichtKatZeit_0.TextChanged
+    Private Sub ubersichtKatZeit_0_Click(sender As System.Object, e As System.EventArgs) Handles ubersichtKatZeit_0.Click
         iKIndex = 0
         KatNamenMarkColor()
         UbersichtAnzeigen()
