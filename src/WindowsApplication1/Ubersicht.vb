@@ -300,6 +300,8 @@ Partial Public Class Ubersicht
                 iAltSumme = 0
                 If iKIndex = 0 Then
                     MessageBox.Show("Bitte zuerst eine Kategorie markieren!", "Keine Kategorie gewählt")
+                    eventArgs.Handled = True
+                    Exit Sub
                 End If
                 ' Focus() moves focus to the box and returns whether that succeeded.
                 If ubersichtEingabeZeit.Focus Then
@@ -337,6 +339,8 @@ Partial Public Class Ubersicht
                 iAltSumme = 0
                 If iKIndex = 0 Then
                     MessageBox.Show("Bitte zuerst eine Kategorie markieren!", "Keine Kategorie gewählt")
+                    eventArgs.Handled = True
+                    Exit Sub
                 End If
                 If ubersichtEingabeZeit.Focus Then
                     sZeitEingabeSpeicher = ubersichtEingabeZeit.Text

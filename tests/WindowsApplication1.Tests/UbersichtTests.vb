@@ -56,6 +56,10 @@ Public Class UbersichtTests
     Public Sub ZeitEingeben()
         If Programmlauf(Me) = 0 Then Return
         Dim u = Eingerichtet()
+        ' "+" typed with no category marked only warns; nothing is booked.
+        u.ubersichtEingabeZeit.Text = "1:00"
+        Assert.Equal({"Keine Kategorie gewählt"}, Antworten(Sub() GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(u.ubersichtEingabeZeit, {New KeyPressEventArgs("+"c)})))
+        Assert.StartsWith("0000", TagDatei()(5))
         Klick(u.ubersichtKatName_1)
         u.ubersichtEingabeZeit.Text = "1:30"
         u.ubersichtEingabePlusButton.PerformClick()
