@@ -215,6 +215,7 @@ Public Class ZeitEditor
             ' The empty record replaces the existing one for the open day. Nothing changes if the
             ' user answers No.
             JahresDatensatzAnlegen(dEditDatum.DayOfYear)    'leere Daten für aktuellen Tag anlegen 
+            iEditKatNr = 0                                  'Neue Kategorie
             EditAnzeigen(0)                                 'Daten anzeigen
         End If
     End Sub
