@@ -89,13 +89,15 @@ Partial Public Class Form_Hauptmenue
             If My.Computer.FileSystem.FileExists(sqliteUserDatei) Then
                 If Not read_Version(sqliteUserDatei) = datenbankVersion Then
                     MsgBox("Die Datenbank des letzten Anwenders ist nicht mehr aktuell." & vbNewLine & "Es wird ein Datenbankupdate durchgeführt.", MsgBoxStyle.Critical, "Warnung")
-                    ' If the update fails, the method returns with no user loaded.
+                    ' If the update fails, no user is loaded.
                     If Not updateDB_1_2(sqliteUserDatei) Then
                         Cursor = Cursors.Default
-                        Exit Sub
+                    Else
+                        User_einlesen(sqliteUserDatei)
                     End If
+                Else
+                    User_einlesen(sqliteUserDatei)
                 End If
-                User_einlesen(sqliteUserDatei)
             Else
                 MsgBox("Die Datenbank des letzten Anwenders ist nicht mehr vorhanden." & vbNewLine & "Bitte legen Sie einen neuen Benutzer an.", MsgBoxStyle.Critical, "Warnung")
             End If
@@ -111,11 +113,12 @@ Partial Public Class Form_Hauptmenue
     End Sub
 
     ''' <summary>
-    ''' Closing the window is always cancelled. The program ends only through Programmende, whose
+    ''' Closing the window by the user is cancelled, while system closes such as shutdown or logoff
+    ''' pass. Otherwise the program ends only through Programmende, whose
     ''' End stops the process without raising this event again.
     ''' </summary>
     Private Sub Hauptmenue_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
     End Sub
 
     'Backcolor neu belegen wenn die Programmfarben geändert wurden
@@ -163,7 +166,6 @@ Partial Public Class Form_Hauptmenue
         ' below does the real check.
         If loadFileDialog.ShowDialog() = DialogResult.OK And loadFileDialog.CheckFileExists Then
             letzterBenutzerDatei = loadFileDialog.SafeFileName
-            sqliteUserDatei = loadFileDialog.FileName
 
             ' Stored before the version check, so the choice is remembered even if the update
             ' fails.
@@ -172,13 +174,14 @@ Partial Public Class Form_Hauptmenue
             If Trim(letzterBenutzerDatei) <> "" Then
                 ' Only the file name is kept. A file chosen outside AppPath is looked up there and
                 ' skipped silently if absent.
-                sqliteUserDatei = AppPath & "\" & letzterBenutzerDatei
-                If My.Computer.FileSystem.FileExists(sqliteUserDatei) Then
-                    If Not read_Version(sqliteUserDatei) = datenbankVersion Then
+                Dim gewaehlteDatei As String = AppPath & "\" & letzterBenutzerDatei
+                If My.Computer.FileSystem.FileExists(gewaehlteDatei) Then
+                    If Not read_Version(gewaehlteDatei) = datenbankVersion Then
                         MsgBox("Die Datenbank des letzten Anwenders ist nicht mehr aktuell." & vbNewLine & "Es wird ein Datenbankupdate durchgeführt.", MsgBoxStyle.Critical, "Warnung")
                         ' On a failed update the previously shown user stays on screen.
-                        If Not updateDB_1_2(sqliteUserDatei) Then Exit Sub
+                        If Not updateDB_1_2(gewaehlteDatei) Then Exit Sub
                     End If
+                    sqliteUserDatei = gewaehlteDatei
                     User_einlesen(sqliteUserDatei)
                 End If
             End If

@@ -1010,7 +1010,7 @@ Module Modul_SQlite_Funktionen
 
             End If
 
-            If Kopf_create_table(sqliteUserDatei) Then
+            If Kopf_create_table(fnDatei) Then
 
             End If
 
