@@ -181,6 +181,15 @@ Public Class Form_Neuer_User
             'alle anderen Controls müssen ab sofort auswertbar sein.
             cmd_Ok.Enabled = True
         End If
+        ' The mode handlers are blocked while loadSperre is set, so the enabled states are applied
+        ' here.
+        WechselWocheTag(Radio_Tag.Checked)
+        If Radio_Tag.Checked = True Then
+            For i As Integer = 1 To 7
+                If chkWochentag(i).Checked = False Then txtWochentag(i).Enabled = False
+            Next
+        End If
+        wechselPause(Radio_flex_Pause.Checked)
         loadSperre = False
     End Sub
 
