@@ -25,13 +25,18 @@ Public Class Form_Sonderfall
         Dim sonderbuchung As dbSonderbuchung
         Dim stmin As ListViewItem.ListViewSubItem
 
+        If Not IsNumeric(txt_minuten.Text) Then
+            txt_minuten.Focus()
+            Exit Sub
+        End If
+
         lv_item = New ListViewItem(DatePick.Value.Date)
 
         sonderbuchung = New dbSonderbuchung
         sonderbuchung.Datum = DateTimeToUnix(DatePick.Value.Date)
         sonderbuchung.Comment = txt_kommentar.Text
-        ' Only the exact text "subtrahieren" negates; any other text adds. CInt throws on empty or
-        ' non-numeric minutes.
+        ' Only the exact text "subtrahieren" negates; any other text adds. Empty or non-numeric
+        ' minutes are rejected above.
         If cmb_vorzeichen.Text = "subtrahieren" Then 'Comboboxwert abfragen optionen subtrahieren und addieren
             sonderbuchung.Saldo = CInt(txt_minuten.Text) * -1
         Else

@@ -132,6 +132,13 @@ Public Class WocheTests
     Public Sub Sonderbuchung_einfuegen_und_mehrere_loeschen()
         Dim gesamt = Function() StdMinToMin(Hole(Function() CType(Feld(f.Form_Hauptmenue, "SaldoFeld"), Label).Text))
         Dim vorher = gesamt()
+        ' Ok without minutes keeps the dialog open and books nothing.
+        UI.Run(Sub()
+                   f.Form_Hauptmenue.cmd_Sonderfall.PerformClick()
+                   Aktivieren(f.Form_Sonderfall)
+                   f.Form_Sonderfall.cmd_ok.PerformClick()
+               End Sub)
+        Assert.True(Hole(Function() f.Form_Sonderfall.Visible))
         For Each minuten In {"90", "30"}
             UI.Run(Sub()
                        f.Form_Hauptmenue.cmd_Sonderfall.PerformClick()
