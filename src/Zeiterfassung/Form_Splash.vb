@@ -68,6 +68,12 @@ Public Class Form_Splash
         pvw = Ini.WertLesen(verdat, "net", "version", "", 1024)
 
         Dim pvw_ = Split(pvw, ".")                                      ' Web Versionsnummer gesplittet 
+        If pvw_.Length < 3 OrElse Not (IsNumeric(pvw_(0)) AndAlso IsNumeric(pvw_(1)) AndAlso IsNumeric(pvw_(2))) Then
+            lbl_Status.Text = "starte Hauptprogramm"
+            lbl_Status.Refresh()
+            Timer1.Enabled = True
+            Return
+        End If
         VersionWeb.Text = String.Format("Version im Web {0}.{1}.{2}", CInt(pvw_(0)), CInt(pvw_(1)), CInt(pvw_(2)))
 
         '*******************+

@@ -39,6 +39,8 @@ Public Module UI
     Private Sub Starten()
         Dim bereit As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
+                                ' an exception in a form's event is noted like a message instead of opening Mono's error dialog
+                                AddHandler Application.ThreadException, Sub(s, e) Meldungen.Add(e.Exception.Message)
                                 marshal = New Control()
                                 marshal.CreateControl()
                                 Dim h = marshal.Handle

@@ -83,6 +83,10 @@ Public Class UpdateTests
         Neu()
         Starten()
         Assert.Equal({"Wartung am Samstag"}, UI.Meldungen)
+        ' A version.ini without a version: the start skips the check and still opens the main window.
+        File.WriteAllText(Path.Combine(tmp, "www", "az-counter.example", "version.ini"), "[net]")
+        Neu()
+        Starten()
     End Sub
 
     ''' <summary>The start ends its process (End) after starting the updater, so it runs in a child process:
