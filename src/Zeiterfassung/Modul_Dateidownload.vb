@@ -12,10 +12,10 @@ Module Modul_Dateidownload
    Optional ByVal progressB As System.Windows.Forms.ProgressBar = Nothing) As Boolean
 
         Dim objReq As System.Net.HttpWebRequest
-        Dim objResp As System.Net.HttpWebResponse
-        Dim objStm As System.IO.BinaryReader
-        Dim objOut As System.IO.BinaryWriter
-        Dim objFSt As System.IO.FileStream
+        Dim objResp As System.Net.HttpWebResponse = Nothing
+        Dim objStm As System.IO.BinaryReader = Nothing
+        Dim objOut As System.IO.BinaryWriter = Nothing
+        Dim objFSt As System.IO.FileStream = Nothing
         Dim objBuff(1024) As Byte
         Dim lngAnz As Integer
         Dim bolProg As Boolean = True
@@ -29,6 +29,7 @@ Module Modul_Dateidownload
         Try
             objReq = (System.Net.WebRequest.Create(sURL))
             objResp = objReq.GetResponse
+            If objResp.ContentLength < 0 Then bolProg = False
             If bolProg Then progressB.Maximum = objResp.ContentLength
             objFSt = New System.IO.FileStream(strFolder & "\" & strFile, System.IO.FileMode.Create)
             objStm = New System.IO.BinaryReader(objResp.GetResponseStream)
@@ -44,6 +45,11 @@ Module Modul_Dateidownload
             Return True
         Catch ex As Exception
             Return False
+        Finally
+            If objOut IsNot Nothing Then objOut.Close()
+            If objStm IsNot Nothing Then objStm.Close()
+            If objFSt IsNot Nothing Then objFSt.Close()
+            If objResp IsNot Nothing Then objResp.Close()
         End Try
     End Function
 
