@@ -46,7 +46,7 @@ Module Module_Registry
         Try
             Select Case Stamm
                 Case "HKLM"
-                    RegKey = Registry.LocalMachine.OpenSubKey(Pfad & "\", True)
+                    RegKey = Registry.LocalMachine.OpenSubKey(Pfad & "\", False)
                     ausWert = RegKey.GetValue(Name, "")
                     RegKey.Close()
                 Case "HKCU"
