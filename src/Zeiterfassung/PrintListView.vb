@@ -19,7 +19,7 @@ Public Class PrintListView
 
     ' Passt die Spaltgröße an und bestimmt die größe der Rechtecke die abgezeichnet werden beim Drucken
     Private Sub SizeColums()
-        Dim g As Graphics = LV.CreateGraphics
+        Using g As Graphics = LV.CreateGraphics
         Dim breite As Integer
         Dim ColSize As Integer
 
@@ -55,6 +55,7 @@ Public Class PrintListView
                 spalteId += 1
             Next
         Next
+        End Using
     End Sub
 
     'Enumerations
@@ -227,9 +228,12 @@ Public Class PrintListView
         'kopfzeile Drucken
         Dim headerFont As New Font(LV.Font.Name, LV.Font.Size + 1, LV.Font.Style)
         e.Graphics.DrawString(kopfZeileText, headerFont, Brushes.Black, CType(rand_links, Single), CType(rand_oben - 20, Single))
+        headerFont.Dispose()
         Do
             rectHeader = New Rectangle(x, y, SpaltenBreite.Item(lauf_spalte + MerkerSpalte), TextHöhe)
-            e.Graphics.FillRectangle(New SolidBrush(HeaderColor), rectHeader)
+            Using headerBrush As New SolidBrush(HeaderColor)
+                e.Graphics.FillRectangle(headerBrush, rectHeader)
+            End Using
             If LV.GridLines = True Then
                 e.Graphics.DrawRectangle(Pens.Black, rectHeader.X, rectHeader.Y, rectHeader.Width, rectHeader.Height)
             End If
@@ -260,7 +264,7 @@ Public Class PrintListView
             'Spalten
             Do
                 'Ausnahme falls ein item weniger Spalten enthält als die Listview
-                If LV.Items.Item(lauf_zeile + MerkerZeile).SubItems.Count > lauf_spalte + MerkerSpalte Then
+                If lauf_zeile + MerkerZeile < LV.Items.Count AndAlso LV.Items.Item(lauf_zeile + MerkerZeile).SubItems.Count > lauf_spalte + MerkerSpalte Then
 
                     rectItem = New Rectangle(x, y, SpaltenBreite.Item(lauf_spalte + MerkerSpalte), TextHöhe)
                     'Hintergrundfarbe bestimmen
@@ -276,7 +280,9 @@ Public Class PrintListView
 
                     e.Graphics.FillRectangle(brush1, rectItem)
                     If LV.GridLines = True Then
-                        e.Graphics.DrawRectangle(New Pen(LV.ForeColor), rectItem)
+                        Using gridPen As New Pen(LV.ForeColor)
+                            e.Graphics.DrawRectangle(gridPen, rectItem)
+                        End Using
                     End If
 
 
@@ -290,6 +296,8 @@ Public Class PrintListView
                     End Select
 
                     e.Graphics.DrawString(LV.Items.Item(lauf_zeile + MerkerZeile).SubItems(lauf_spalte + MerkerSpalte).Text, LV.Font, brush2, CType(rectItem, RectangleF), sformat)
+                    brush1.Dispose()
+                    brush2.Dispose()
                 End If
 
                 y += TextHöhe
@@ -300,7 +308,7 @@ Public Class PrintListView
             lauf_spalte += 1
         Loop Until lauf_spalte + MerkerSpalte >= LV.Columns.Count Or druckbare_breite + rand_links < (x + SpaltenBreite.Item(lauf_spalte + MerkerSpalte - 1))
         'jetzt entscheiden ob weitergedruckt werden muss.
-        If lauf_spalte + MerkerSpalte = LV.Columns.Count And lauf_zeile + MerkerZeile = LV.Items.Count Then
+        If lauf_spalte + MerkerSpalte = LV.Columns.Count And lauf_zeile + MerkerZeile >= LV.Items.Count Then
             'Gibt es keine neuen Spalten und Zeilen leere ich den Merker
             e.HasMorePages = False
             MerkerZeile = 0
