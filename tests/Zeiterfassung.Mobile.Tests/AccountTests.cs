@@ -21,6 +21,9 @@ namespace Zeiterfassung.Mobile.Tests
             DesktopPlatform.Init(new DesktopSqLite(DbPath));
             Assert.True(Login("admin", "geheim"));
             Assert.Single(DependencyService.Get<ISqLite>().GetConnection().Table<SystemSettings>().ToList());
+            // Nor does creating the database again on it.
+            Db.CreateLocalDatabase();
+            Assert.True(Login("admin", "geheim"));
         }
 
         [Fact]

@@ -4,6 +4,7 @@ using System.Linq;
 using Xamarin.Forms;
 using Xunit;
 using XamarinPlatform;
+using Zeiterfassung.Data.Interface;
 using Zeiterfassung.Models;
 using Zeiterfassung.Services;
 using Zeiterfassung.ViewModels;
@@ -101,6 +102,11 @@ namespace Zeiterfassung.Mobile.Tests
             Assert.IsType<ZeitBuchungView>(screen.Top);
             Assert.Equal(new[] { -1, -2, 7 }, Db.GetBookings().Select(b => b.Status));
             Assert.All(Db.GetBookings(), b => Assert.Equal("34373131", b.PersNr));
+
+            // A list that can't be read is shown when the page opens and at a tap, which books nothing.
+            DependencyService.Get<ISqLite>().GetConnection().Execute("drop table Zeitbuchung");
+            Do(screen, "back", "tap ImageZeitBuchung", "tap ImageKommt");
+            Assert.Equal(2, screen.Messages.Count(m => m.Contains("Zeitbuchung")));
         }
 
         [Fact]

@@ -81,10 +81,8 @@ namespace Zeiterfassung.Data
             #region System User
 
             _connection.CreateTable<SystemUser>();
-            // All system users are removed on every call, so afterwards the only account is the
-            // default admin.
-            _connection.DeleteAll<SystemUser>();
-
+            // The default admin is seeded only when the table is empty, so a changed password
+            // survives repeated calls.
             var dbUser = new SystemUser
             {
                 UserName = "admin",
@@ -92,7 +90,8 @@ namespace Zeiterfassung.Data
                 IsAdmin = true
             };
 
-            _connection.Insert(dbUser);
+            if (_connection.Table<SystemUser>().FirstOrDefault() == null)
+                _connection.Insert(dbUser);
 
             #endregion
         }
@@ -239,8 +238,8 @@ namespace Zeiterfassung.Data
         {
             // The user name is lower-cased before comparing, so the stored UserName must be lower
             // case to match. Stored passwords are decrypted and compared with the plain-text
-            // argument.
-            var user = _connection.Table<SystemUser>().FirstOrDefault(u => u.UserName == userName.ToLower() && Crypto.DecryptAes(u.Password) == password);
+            // argument, in memory, as the decrypt call cannot be turned into SQL.
+            var user = _connection.Table<SystemUser>().ToList().FirstOrDefault(u => u.UserName == userName.ToLower() && Crypto.DecryptAes(u.Password) == password);
             return user;
         }
 
@@ -668,14 +667,14 @@ namespace Zeiterfassung.Data
             return _connection.Table<FlexKostenstellen>().Select(b => b).ToList();
         }
 
-        public Kostenstellen GetFlexKostenstellen(int id)
+        public FlexKostenstellen GetFlexKostenstellen(int id)
         {
-            return _connection.Table<Kostenstellen>().FirstOrDefault(b => b.Id == id);
+            return _connection.Table<FlexKostenstellen>().FirstOrDefault(b => b.Id == id);
         }
 
         public void DeleteFlexKostenstellen(int id)
         {
-            _connection.Delete<Kostenstellen>(id);
+            _connection.Delete<FlexKostenstellen>(id);
         }
 
         public FlexKostenstellen AddFlexKostenstellen(FlexKostenstellen FlexKostenstellen)

@@ -36,6 +36,7 @@ namespace Zeiterfassung.ViewModels
             catch (Exception ex)
             {
                 var msg = ex.Message;
+                UtilityService.ShowMessage(msg);
             }
         }
 
@@ -155,7 +156,7 @@ namespace Zeiterfassung.ViewModels
             }
             catch (Exception ex)
             {
-
+                UtilityService.ShowMessage(ex.Message);
             }
             ButtonAction = CommonConstants.BookingButtonAction.KommtEnd;
             MessagingCenter.Send(this, "ShowHideButton");
@@ -205,7 +206,7 @@ namespace Zeiterfassung.ViewModels
             }
             catch (Exception ex)
             {
-
+                UtilityService.ShowMessage(ex.Message);
             }
             ButtonAction = CommonConstants.BookingButtonAction.GehtEnd;
             MessagingCenter.Send(this, "ShowHideButton");
@@ -257,7 +258,7 @@ namespace Zeiterfassung.ViewModels
             }
             catch (Exception ex)
             {
-
+                UtilityService.ShowMessage(ex.Message);
             }
             ButtonAction = CommonConstants.BookingButtonAction.VolEnd;
             MessagingCenter.Send(this, "ShowHideButton");
