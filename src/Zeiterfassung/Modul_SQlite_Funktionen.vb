@@ -1027,8 +1027,8 @@ Module Modul_SQlite_Funktionen
 
             End If
 
-            ' Any exception ends the copy at the failing row. Rows inserted so far stay, and the
-            ' function still returns True.
+            ' Any exception ends the copy at the failing row and the function returns False. Rows
+            ' inserted so far stay.
             Try
 
                 Dim Saldo As New dbSaldo
@@ -1100,10 +1100,10 @@ Module Modul_SQlite_Funktionen
                 sqlcmd.Dispose()
 
             Catch ex As Exception
-
+                Return False
             End Try
 
-            If Tag_create_table(sqliteUserDatei) Then
+            If Tag_create_table(fnDatei) Then
 
             End If
 
@@ -1150,7 +1150,7 @@ Module Modul_SQlite_Funktionen
                 sqlcmd.Dispose()
 
             Catch ex As Exception
-
+                Return False
             End Try
         End If
 

@@ -48,10 +48,16 @@ Public Class BenutzerTests
     Public Sub Benutzer_laden_merkt_ihn_in_der_INI_und_schliessen_vergisst_ihn()
         Dim ordner = Neu()
         Dim datei = MitBenutzer(Today.AddDays(-3))
+        Tag_write_Tag(datei, DateTimeToUnix(Today), 480, 960, 0, 0, 0, 0)
         Dim f = Formulare()
         Dim zweiter = Path.Combine(ordner, "Zweiter.db3"), anderswo = Path.Combine(ordner, "alt", "Dritter.db3")
         File.Copy(datei.Replace("\", "/"), zweiter)
         create_versionTable(zweiter, 1)
+        Dim vierter = Path.Combine(ordner, "Vierter.db3"), fuenfter = Path.Combine(ordner, "Fuenfter.db3")
+        File.Copy(zweiter, vierter)
+        File.Copy(zweiter, fuenfter)
+        Wert(vierter, "insert into Saldo (Datum, Flags) values (1, 10)")
+        Wert(fuenfter, "insert into Tag (Datum, Flags) values (1, 1)")
         Directory.CreateDirectory(Path.GetDirectoryName(anderswo))
         File.Copy(datei.Replace("\", "/"), anderswo)
         UI.Run(Sub() f.Form_Hauptmenue.Menü_Benutzer_schließen.PerformClick())
@@ -73,9 +79,16 @@ Public Class BenutzerTests
         laden(zweiter)
         Assert.Contains("nicht mehr aktuell", UI.Meldungen.Single())
         Assert.Equal(2L, Wert(zweiter, "select Version from Version"))
+        ' The loaded file keeps its times, and so does the file that was open.
+        Assert.Equal(1L, Wert(zweiter, "select count(*) from Tag"))
+        Assert.Equal(1L, Wert(datei, "select count(*) from Tag"))
         Assert.Equal("Zweiter.db3", New INIDatei().WertLesen(iniFile, "User", "letzter Benutzer", "", 1024))
         Assert.True(Hole(Function() f.Form_Hauptmenue.Box_Zeiterfassung.Visible))
         Assert.Equal("Test", Hole(Function() f.Form_Hauptmenue.lbl_Benutzer.Text))
+        Assert.EndsWith("Zweiter.db3", sqliteUserDatei)
+        ' An update that stops at an old row with empty columns fails, and the open user stays.
+        laden(vierter)
+        laden(fuenfter)
         Assert.EndsWith("Zweiter.db3", sqliteUserDatei)
     End Sub
 
