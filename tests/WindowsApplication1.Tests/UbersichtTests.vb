@@ -193,6 +193,10 @@ Public Class UbersichtTests
         Select Case Programmlauf(Me, 2)
             Case 1
                 Dim u = Eingerichtet()
+                ' The start and the timer's first save fall in the same minute.
+                Do While Now.Second >= 55
+                    Warte(1)
+                Loop
                 u.ubersichtStartStopButton_1.PerformClick()
                 iStopStartZeit = Summe(iStopStartZeit, 45)
                 ' The timer saves the running stopwatch once a minute; then the program is killed.
